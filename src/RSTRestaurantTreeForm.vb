@@ -536,7 +536,7 @@ Partial Public Class RSTRestaurantTreeForm
         Dim lID As Guid = lSubGroupNode.ID
 
         ' The selected node's ID is handed to the new section as its restaurant.
-        lForm = New RSTSectionForm(RSTCommon.ActionType.NewItem, lID, Guid.Empty)
+        lForm = New RSTSectionForm(RSTCommon.ActionType.CreateNew, lID, Guid.Empty)
         lForm.MdiParent = SLApplication.MainForm
         lForm.Show()
 
@@ -555,7 +555,7 @@ Partial Public Class RSTRestaurantTreeForm
         Dim lBuildingID As Guid = lBuildingNode.ID
 
 
-        lForm = New RSTTableForm(RSTCommon.ActionType.NewItem, lBuildingID, lSectionID, Guid.Empty)
+        lForm = New RSTTableForm(RSTCommon.ActionType.CreateNew, lBuildingID, lSectionID, Guid.Empty)
         lForm.MdiParent = SLApplication.MainForm
         lForm.Show()
 
@@ -572,7 +572,7 @@ Partial Public Class RSTRestaurantTreeForm
         Dim lBuildingID As Guid = lBuildingNode.ID
 
         ' Only the selected table's ID is passed. The parent is read but not handed to the form.
-        lForm = New RSTTableActionForm(RSTCommon.ActionType.NewItem, Guid.Empty, lTableID)
+        lForm = New RSTTableActionForm(RSTCommon.ActionType.CreateNew, Guid.Empty, lTableID)
         lForm.MdiParent = SLApplication.MainForm
         lForm.Show()
 

@@ -1,3 +1,5 @@
+Imports ZendeRio.RSTReports
+
 Partial Public Class RSTTableActionProccessForm
     Inherits MNCommonLibrary.MNForm
 

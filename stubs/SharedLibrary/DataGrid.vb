@@ -1,0 +1,228 @@
+' Stand-in for the data grid of the maker's SharedLibrary: the rows of its GridBinder (a detail
+' binder matched to its master's current row and saved with it), the hosted controls as its
+' columns and the other columns generated and prepared by PreparingGeneratedColumnStyles.
+Imports System.ComponentModel
+Imports Npgsql
+
+Namespace SharedLibrary
+
+    Public Class SLDataGrid
+        Inherits DataGridView
+
+        Public Class DefaultColumnSettings
+            Public ReadOnly MappingName As String
+            Public Order As Integer
+            Public Width As Integer = 100
+            Public Visible As Boolean = True
+
+            Public Sub New(ByVal pMappingName As String, ByVal pOrder As Integer)
+                MappingName = pMappingName
+                Order = pOrder
+            End Sub
+        End Class
+
+        Public Class DefaultColumnSettingsCollection
+            Inherits List(Of DefaultColumnSettings)
+        End Class
+
+        Public Event PreparingGeneratedColumnStyles(ByVal sender As Object, ByVal e As DefaultColumnSettingsCollection)
+
+        Public ReadOnly GridBinder As New SLGridBinder
+        Public ReadOnly HostedControls As New List(Of SLIBoundControl)
+        Public Property HiddenColumnNames As String() = New String() {}
+        Public Property HostedControlsVisible As Boolean = True
+        Public Property BufferedRowsCount As Integer
+        Public Property RowContextMenu As ContextMenu
+
+        Public Sub New()
+            GridBinder.Grid = Me
+            AutoGenerateColumns = False
+            AllowUserToAddRows = True
+            RowHeadersWidth = 24
+        End Sub
+
+        ''' <summary>Shows the binder's rows: the hosted controls' columns, then the generated ones in their prepared order.</summary>
+        Public Sub Bind(ByVal pTable As DataTable)
+            DataSource = Nothing
+            Columns.Clear()
+            Dim lHosted As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            For Each lControl As SLIBoundControl In HostedControls
+                Dim lName As String = lControl.Binding.ReadColumnName
+                If Not pTable.Columns.Contains(lName) Then Continue For
+                lHosted.Add(lName)
+                Dim lCaption As Object = CallByName(lControl, "Caption", CallType.Get)
+                Dim lColumn As New DataGridViewTextBoxColumn With {.Name = lName, .DataPropertyName = lName, .Tag = lControl,
+                    .HeaderText = If(lCaption Is Nothing, lName, lCaption.ToString()), .ReadOnly = CBool(CallByName(lControl, "ReadOnly", CallType.Get))}
+                Columns.Add(lColumn)
+            Next
+            Dim lSettings As New DefaultColumnSettingsCollection
+            For Each lDataColumn As DataColumn In pTable.Columns
+                If Not lHosted.Contains(lDataColumn.ColumnName) Then lSettings.Add(New DefaultColumnSettings(lDataColumn.ColumnName, lSettings.Count + Columns.Count))
+            Next
+            RaiseEvent PreparingGeneratedColumnStyles(Me, lSettings)
+            For Each lSetting As DefaultColumnSettings In lSettings.OrderBy(Function(s) s.Order).ToList()
+                Dim lHidden As Boolean = Array.Exists(HiddenColumnNames, Function(n) String.Equals(n, lSetting.MappingName, StringComparison.OrdinalIgnoreCase))
+                Columns.Add(New DataGridViewTextBoxColumn With {.Name = lSetting.MappingName, .DataPropertyName = lSetting.MappingName,
+                    .HeaderText = lSetting.MappingName, .Width = lSetting.Width, .Visible = lSetting.Visible AndAlso Not lHidden AndAlso Not lDataColumn0(pTable, lSetting)})
+            Next
+            DataSource = pTable
+            AllowUserToAddRows = GridBinder.IsAdditionAllowed
+            AllowUserToDeleteRows = GridBinder.IsDeleteAllowed
+            [ReadOnly] = Not GridBinder.IsUpdateAllowed AndAlso Not GridBinder.IsAdditionAllowed
+        End Sub
+
+        ''' <summary>The first column is the row's ID and is not shown.</summary>
+        Private Shared Function lDataColumn0(ByVal pTable As DataTable, ByVal pSetting As DefaultColumnSettings) As Boolean
+            Return pTable.Columns.Count > 0 AndAlso pTable.Columns(0).ColumnName = pSetting.MappingName
+        End Function
+
+        ''' <summary>A hosted list shows its item's text rather than the stored value.</summary>
+        Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+            Dim lControl As SLIBoundControl = TryCast(Columns(e.ColumnIndex).Tag, SLIBoundControl)
+            If lControl IsNot Nothing AndAlso e.Value IsNot Nothing Then
+                e.Value = lControl.DisplayText(e.Value)
+                e.FormattingApplied = True
+            End If
+            MyBase.OnCellFormatting(e)
+        End Sub
+
+        ''' <summary>A typed text in a hosted column is read by its control into the stored value.</summary>
+        Protected Overrides Sub OnCellParsing(ByVal e As DataGridViewCellParsingEventArgs)
+            Dim lControl As SLIBoundControl = TryCast(Columns(e.ColumnIndex).Tag, SLIBoundControl)
+            If lControl IsNot Nothing Then
+                lControl.Value = e.Value
+                e.Value = If(SLData.IsVoid(lControl.Value), CObj(DBNull.Value), lControl.Value)
+                e.ParsingApplied = True
+            End If
+            MyBase.OnCellParsing(e)
+        End Sub
+
+        Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellDoubleClick(e)
+            If e.RowIndex < 0 OrElse RowContextMenu Is Nothing Then Return
+            For Each lItem As MenuItem In RowContextMenu.MenuItems
+                If lItem.DefaultItem AndAlso lItem.Visible Then lItem.PerformClick()
+            Next
+        End Sub
+
+        Protected Overrides Sub OnCellMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
+            MyBase.OnCellMouseDown(e)
+            If e.Button = MouseButtons.Right AndAlso e.RowIndex >= 0 AndAlso RowContextMenu IsNot Nothing Then
+                CurrentCell = Rows(e.RowIndex).Cells(Math.Max(0, FirstDisplayedColumnIndex()))
+                RowContextMenu.Show(Me, PointToClient(Cursor.Position))
+            End If
+        End Sub
+
+        Private Function FirstDisplayedColumnIndex() As Integer
+            For Each lColumn As DataGridViewColumn In Columns
+                If lColumn.Visible Then Return lColumn.Index
+            Next
+            Return 0
+        End Function
+
+        ''' <summary>The row of the binder's table under the current cell.</summary>
+        Public ReadOnly Property CurrentDataRow As DataRow
+            Get
+                If CurrentRow Is Nothing OrElse CurrentRow.IsNewRow Then Return Nothing
+                Return CType(CurrentRow.DataBoundItem, DataRowView).Row
+            End Get
+        End Property
+
+        ''' <summary>A dialog that lists the columns; the checked ones are shown.</summary>
+        Public Sub ShowColumnChooser()
+            Using lForm As New Form With {.Text = SLLocalization.SwitchStrings("الأعمدة", "Columns"), .ClientSize = New Size(260, 320), .StartPosition = FormStartPosition.CenterParent, .Name = "ColumnChooser"}
+                Dim lList As New CheckedListBox With {.Dock = DockStyle.Fill, .CheckOnClick = True, .Name = "ColumnList"}
+                For Each lColumn As DataGridViewColumn In Columns
+                    lList.Items.Add(lColumn.Name, lColumn.Visible)
+                Next
+                Dim lOK As New Button With {.Text = SLLocalization.SwitchStrings("موافق", "OK"), .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK, .Name = "OKButton"}
+                lForm.Controls.Add(lList)
+                lForm.Controls.Add(lOK)
+                If lForm.ShowDialog() <> DialogResult.OK Then Return
+                For i As Integer = 0 To lList.Items.Count - 1
+                    Columns(i).Visible = lList.GetItemChecked(i)
+                Next
+            End Using
+        End Sub
+    End Class
+
+    ''' <summary>The detail binder of a grid: its rows follow the master's current row and are saved with it.</summary>
+    Public Class SLGridBinder
+        Inherits SLDataBinder
+
+        Private gMaster As SLDataBinder
+        Public Grid As SLDataGrid
+        Public Property ForiegnKeyName As DualColumns
+        Public Property IsAdditionAllowed As Boolean = True
+        Public Property IsDeleteAllowed As Boolean = True
+        Public Property IsUpdateAllowed As Boolean = True
+
+        Public Property MasterDataBinder As SLDataBinder
+            Get
+                Return gMaster
+            End Get
+            Set(ByVal value As SLDataBinder)
+                gMaster = value
+                If value IsNot Nothing Then value.DetailBinders.Add(Me)
+            End Set
+        End Property
+
+        Protected Overrides Function LoadQuery() As DataTable
+            Dim lTable As DataTable
+            If gMaster Is Nothing OrElse ForiegnKeyName Is Nothing Then
+                lTable = MyBase.LoadQuery()
+            Else
+                lTable = SLDb.Fill("SELECT * FROM (" & QueryStatment & ") q WHERE " & ForiegnKeyName.Arabic & " = ?", SLData.nzGUID(gMaster.CurrentRowID)).Tables(0)
+            End If
+            AddHandler lTable.TableNewRow, AddressOf NewGridRow
+            If Grid IsNot Nothing Then Grid.Bind(lTable)
+            Return lTable
+        End Function
+
+        Private Sub NewGridRow(ByVal sender As Object, ByVal e As DataTableNewRowEventArgs)
+            If e.Row.Table.Columns(0).DataType Is GetType(Guid) Then e.Row(0) = Guid.NewGuid()
+        End Sub
+
+        ''' <summary>The table the rows are written to: UniqueTableName, or else the temporary table's name less "tempdb".</summary>
+        Private ReadOnly Property TargetTable As String
+            Get
+                If Not String.IsNullOrEmpty(UniqueTableName) Then Return UniqueTableName
+                Return DatabaseSideCommitter.TempTableName.Replace("tempdb", "")
+            End Get
+        End Property
+
+        Protected Overrides Sub WriteDetails(ByVal pConnection As NpgsqlConnection, ByVal pMasterID As Object)
+            If gTable Is Nothing OrElse Grid Is Nothing Then Return
+            Grid.EndEdit()
+            Dim lTable As String = TargetTable
+            For Each lRow As DataRow In gTable.Rows
+                Select Case lRow.RowState
+                    Case DataRowState.Deleted
+                        SLDb.Command(pConnection, "DELETE FROM " & lTable & " WHERE ID = ?", New Object() {lRow(0, DataRowVersion.Original)}).ExecuteNonQuery()
+                    Case DataRowState.Added, DataRowState.Modified
+                        Dim lValues As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+                        For Each lControl As SLIBoundControl In Grid.HostedControls
+                            If Not String.IsNullOrEmpty(lControl.Binding.WriteColumnName) AndAlso gTable.Columns.Contains(lControl.Binding.ReadColumnName) Then
+                                lValues(lControl.Binding.WriteColumnName) = lRow(lControl.Binding.ReadColumnName)
+                            End If
+                        Next
+                        lValues(ForiegnKeyName.English) = pMasterID
+                        WriteDetailRow(pConnection, lTable, lRow(0), lValues, lRow.RowState = DataRowState.Added)
+                End Select
+            Next
+        End Sub
+
+        Private Sub WriteDetailRow(ByVal pConnection As NpgsqlConnection, ByVal pTable As String, ByVal pID As Object, ByVal pValues As Dictionary(Of String, Object), ByVal pIsNew As Boolean)
+            Dim lSaved As String = UniqueTableName, lProcedure As String = DatabaseSideCommitter.SaveStoredProcedureName
+            UniqueTableName = pTable
+            DatabaseSideCommitter.SaveStoredProcedureName = ""
+            Try
+                WriteRow(pConnection, pID, pValues, pIsNew)
+            Finally
+                UniqueTableName = lSaved
+                DatabaseSideCommitter.SaveStoredProcedureName = lProcedure
+            End Try
+        End Sub
+    End Class
+
+End Namespace
