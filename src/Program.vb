@@ -9,11 +9,16 @@ Public Module Program
     Public Sub Main()
         SharedLibrary.SLSqlServer.ConnectionString = ConfigurationManager.ConnectionStrings("ZendeRio").ConnectionString
         Application.EnableVisualStyles()
-        Dim lMainForm As New Form With {.IsMdiContainer = True, .Text = "ZendeRio", .WindowState = FormWindowState.Maximized}
+        Application.Run(CreateMainWindow())
+    End Sub
+
+    ''' <summary>The main window, with the menu shown inside it.</summary>
+    Public Function CreateMainWindow() As Form
+        Dim lMainForm As New Form With {.IsMdiContainer = True, .Text = "ZendeRio", .Size = New Size(1024, 768)}
         SharedLibrary.SLApplication.MainForm = lMainForm
         Dim lMenu As New MnuForm With {.MdiParent = lMainForm}
         lMenu.Show()
-        Application.Run(lMainForm)
-    End Sub
+        Return lMainForm
+    End Function
 
 End Module
