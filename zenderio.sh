@@ -37,13 +37,13 @@ case "${1:-}" in
     test)
         install_packages
         prepare_database zenderio_test fresh
-        dotnet build tests -v q -nologo
+        dotnet build tests -v q -nologo -clp:ErrorsOnly
         if [ -n "${DISPLAY:-}" ]; then dotnet test tests --no-build; else xvfb-run -a dotnet test tests --no-build; fi
         ;;
     start)
         install_packages
         prepare_database zenderio
-        dotnet build src -v q -nologo
+        dotnet build src -v q -nologo -clp:ErrorsOnly
         if [ -n "${DISPLAY:-}" ]; then mono src/bin/Debug/net48/ZendeRio.exe; else xvfb-run -a mono src/bin/Debug/net48/ZendeRio.exe; fi
         ;;
     *)

@@ -27,6 +27,7 @@ Partial Class MnuForm
     Friend WithEvents MnButton4 As MNButton
     Friend WithEvents MnButton5 As MNButton
     Friend WithEvents MnButton6 As MNButton
+    Friend WithEvents MnButton7 As MNButton
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.Button1 = New MNCommonLibrary.MNButton
         Me.MnButton1 = New MNCommonLibrary.MNButton
@@ -35,6 +36,7 @@ Partial Class MnuForm
         Me.MnButton4 = New MNCommonLibrary.MNButton
         Me.MnButton5 = New MNCommonLibrary.MNButton
         Me.MnButton6 = New MNCommonLibrary.MNButton
+        Me.MnButton7 = New MNCommonLibrary.MNButton
         Me.SuspendLayout()
         '
         'Button1
@@ -100,11 +102,20 @@ Partial Class MnuForm
         Me.MnButton6.Size = New System.Drawing.Size(272, 23)
         Me.MnButton6.TabIndex = 0
         '
+        'MnButton7
+        '
+        Me.MnButton7.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MnButton7.Caption = New SharedLibrary.DualStrings("شيف", "Chief")
+        Me.MnButton7.Location = New System.Drawing.Point(8, 232)
+        Me.MnButton7.Name = "MnButton7"
+        Me.MnButton7.Size = New System.Drawing.Size(272, 23)
+        Me.MnButton7.TabIndex = 2
+        '
         'MnuForm
         '
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.Caption = New SharedLibrary.DualStrings("Menu", "")
-        Me.ClientSize = New System.Drawing.Size(284, 227)
+        Me.ClientSize = New System.Drawing.Size(284, 259)
         Me.Controls.Add(Me.MnButton5)
         Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.MnButton1)
@@ -112,6 +123,7 @@ Partial Class MnuForm
         Me.Controls.Add(Me.MnButton3)
         Me.Controls.Add(Me.MnButton4)
         Me.Controls.Add(Me.MnButton6)
+        Me.Controls.Add(Me.MnButton7)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False

@@ -61,4 +61,8 @@ Public Class MnuForm
         ShowForm(New RSTTableActionTypeForm)
     End Sub
 
+    Private Sub MnButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MnButton7.Click
+        ShowForm(New RSTChiefForm)
+    End Sub
+
 End Class

@@ -62,7 +62,7 @@ Partial Class RSTChiefForm
 		Me.ChifeDataBinder.ShowActionButton = True
 		Me.ChifeDataBinder.Size = New System.Drawing.Size(458, 26)
 		Me.ChifeDataBinder.TimeStampColumnName = New SharedLibrary.DualColumns(Nothing, Nothing)
-		Me.ChifeDataBinder.UniqueTableName = "rstRestaurant"
+		Me.ChifeDataBinder.UniqueTableName = "rstChief"
 		'
 		'RemarksTextBox
 		'

@@ -361,7 +361,8 @@ Partial Public Class RSTRestaurantTreeForm
 
     Protected Overrides Function GetTablesNames() As String()
 
-        Return New String() {}
+        ' One table a level, in RSTCommon.ItemType order: restaurant, section, table.
+        Return New String() {"rstRestaurant", "rstSection", "rstTable"}
 
     End Function
 

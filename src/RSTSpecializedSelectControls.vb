@@ -104,7 +104,7 @@ Public Class RSTRestaurantLookup
     End Sub
 
     Protected Overrides Function CreateForm(ByVal pAction As SLSpecializeHelper.ActionEnum, ByVal pInitialName As String) As SLITypeEditForm
-
+        Return New RSTRestaurantForm
     End Function
 
     Public Overrides ReadOnly Property EntityReferenceTypeName() As String

@@ -14,6 +14,7 @@ Imports HSSecurity
 ''' -----------------------------------------------------------------------------
 Partial Public Class RSTTableActionTypeForm
     Inherits MNForm
+    Implements SLITypeEditForm
 
 #Region "Permission"
     ''' <summary>
@@ -83,6 +84,24 @@ Partial Public Class RSTTableActionTypeForm
 
     End Sub
 
+
+    Public ReadOnly Property AddActionButtons() As Boolean Implements SLITypeEditForm.AddActionButtons
+        Get
+            Return True
+        End Get
+    End Property
+
+    Public ReadOnly Property MasterDataBinder() As SLDataBinder Implements SLITypeEditForm.MasterDataBinder
+        Get
+            Return ActionTypeDataBinder
+        End Get
+    End Property
+
+    Public ReadOnly Property NameTextBox() As SLTextBox Implements SLITypeEditForm.NameTextBox
+        Get
+            Return NameATextBox
+        End Get
+    End Property
 
     Public Class RSTTableActionTypeParentMenuEventArgs : Inherits System.EventArgs
         Public Databinder As SLDataBinder

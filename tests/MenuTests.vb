@@ -11,7 +11,7 @@ Public Class MenuTests
                      {lMenu.Button1, GetType(RSTRestaurantTreeForm)}, {lMenu.MnButton1, GetType(RSTRestaurantForm)},
                      {lMenu.MnButton2, GetType(RSTSectionForm)}, {lMenu.MnButton3, GetType(RSTTableForm)},
                      {lMenu.MnButton4, GetType(RSTTableActionForm)}, {lMenu.MnButton5, GetType(RSTTableActionProccessForm)},
-                     {lMenu.MnButton6, GetType(RSTTableActionTypeForm)}}
+                     {lMenu.MnButton6, GetType(RSTTableActionTypeForm)}, {lMenu.MnButton7, GetType(RSTChiefForm)}}
                  For Each lPair In lButtons
                      lPair.Key.PerformClick()
                      Pump()

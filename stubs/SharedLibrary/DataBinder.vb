@@ -262,7 +262,7 @@ Namespace SharedLibrary
         End Function
 
         ''' <summary>Checks the Required, Unique and Key rules; a broken one is told to the user.</summary>
-        Protected Function Validate() As Boolean
+        Protected Function ValidateRow() As Boolean
             Dim lID As Object = CurrentRowID
             For Each lBinding As SLDataBindingBase In Bindings
                 Dim lValue As Object = lBinding.Owner.Value
@@ -299,7 +299,7 @@ Namespace SharedLibrary
             If CurrentRow Is Nothing Then Return False
             Dim e As New CancelEventArgs
             RaiseEvent Committing(Me, e)
-            If e.Cancel OrElse Not Validate() Then Return False
+            If e.Cancel OrElse Not ValidateRow() Then Return False
             Dim lID As Object = CurrentRowID
             Try
                 Using lConnection As NpgsqlConnection = SLDb.Open(), lTransaction As NpgsqlTransaction = lConnection.BeginTransaction()
