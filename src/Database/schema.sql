@@ -124,3 +124,34 @@ RETURNS TABLE (ID uuid, Level int) AS $$
         SELECT I.ID, I.Parent_ID, P.Depth + 1 FROM Path P JOIN vrstRestaurantTreeItem I ON I.ID = P.Parent_ID)
     SELECT P.ID, (SELECT max(Depth) FROM Path) - P.Depth + 1 FROM Path P ORDER BY P.Depth DESC;
 $$ LANGUAGE sql STABLE;
+
+-- Saves a table action handed over as one JSON row: its ID, whether it is new, and the
+-- columns the card writes (by their names in rstTableAction).
+CREATE FUNCTION spRSTTableActionSave(pRow json) RETURNS TABLE (ID uuid) AS $$
+    INSERT INTO rstTableAction AS A (ID, rstTable_ID, rstTableActionType_ID, AgentAcc_ID, Mr,
+        RequestDate, RequestTime, RequestRemarks, StartDate, StartTime, ActionDuration, StartRemarks,
+        RequestEndDate, RequestEndTime, RequestEndRemarks, EndDate, EndTime, EndRemarks, Remarks, SeLevel)
+    SELECT (pRow->>'id')::uuid, (pRow->>'rsttable_id')::uuid, (pRow->>'rsttableactiontype_id')::uuid,
+        (pRow->>'agentacc_id')::uuid, pRow->>'mr',
+        (pRow->>'requestdate')::timestamp, (pRow->>'requesttime')::timestamp, pRow->>'requestremarks',
+        (pRow->>'startdate')::timestamp, (pRow->>'starttime')::timestamp, (pRow->>'actionduration')::timestamp, pRow->>'startremarks',
+        (pRow->>'requestenddate')::timestamp, (pRow->>'requestendtime')::timestamp, pRow->>'requestendremarks',
+        (pRow->>'enddate')::timestamp, (pRow->>'endtime')::timestamp, pRow->>'endremarks', pRow->>'remarks', (pRow->>'selevel')::int
+    ON CONFLICT (ID) DO UPDATE SET
+        Mr = EXCLUDED.Mr, AgentAcc_ID = EXCLUDED.AgentAcc_ID,
+        RequestDate = EXCLUDED.RequestDate, RequestTime = EXCLUDED.RequestTime, RequestRemarks = EXCLUDED.RequestRemarks,
+        StartTime = EXCLUDED.StartTime, ActionDuration = EXCLUDED.ActionDuration, StartRemarks = EXCLUDED.StartRemarks,
+        RequestEndDate = EXCLUDED.RequestEndDate, RequestEndTime = EXCLUDED.RequestEndTime, RequestEndRemarks = EXCLUDED.RequestEndRemarks,
+        EndDate = EXCLUDED.EndDate, EndTime = EXCLUDED.EndTime, EndRemarks = EXCLUDED.EndRemarks,
+        Remarks = EXCLUDED.Remarks, SeLevel = coalesce(EXCLUDED.SeLevel, A.SeLevel), EditDate = localtimestamp
+    RETURNING A.ID;
+$$ LANGUAGE sql;
+
+-- The row a table action's label prints.
+CREATE FUNCTION sprrstTableActionForLabelDesigner(pID uuid)
+RETURNS TABLE (Code varchar, Restaurant varchar, Section varchar, TableCode varchar, ActionType varchar, Mr varchar, StartTime timestamp) AS $$
+    SELECT A.Code, I.rstrNameAE, I.rstsNameAE, I.rsttCode, T.NameA, A.Mr, A.StartTime
+    FROM rstTableAction A LEFT JOIN vrstTableInfo I ON I.rstTable_ID = A.rstTable_ID
+         LEFT JOIN rstTableActionType T ON T.ID = A.rstTableActionType_ID
+    WHERE A.ID = pID;
+$$ LANGUAGE sql STABLE;

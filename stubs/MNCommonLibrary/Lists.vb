@@ -324,7 +324,7 @@ Namespace MNCommonLibrary
         Private gQuery As String = ""
         Private gRows As DataTable
         Public ReadOnly Captions As New List(Of ColumnInfo)
-        Public Property ColumnWidths As Integer()
+        Private gColumnWidths As Integer()
         Public Property Caption As DualStrings
         Public Property GridValueColumnName As String = ""
         Public Property [ReadOnly] As Boolean
@@ -334,6 +334,17 @@ Namespace MNCommonLibrary
             gGridHosting = New SLGridHosting(Me)
             DropDownStyle = ComboBoxStyle.DropDown
         End Sub
+
+        ''' <summary>The width of each column of the query; a width of 0 hides the column.</summary>
+        Public Property ColumnWidths As Integer()
+            Get
+                Return gColumnWidths
+            End Get
+            Set(ByVal value As Integer())
+                gColumnWidths = value
+                If gRows IsNot Nothing Then ReloadRows()
+            End Set
+        End Property
 
         Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
             Get

@@ -88,18 +88,18 @@ Namespace MNCommonLibrary
     Public Class MNTreeForm
         Inherits MNForm
 
-        Protected Friend tvwMain As MNTreeView
-        Protected Friend lvwMain As MNListView
-        Protected Friend tbMain As MNToolBar
-        Protected Friend pnlBottom As Panel
-        Protected Friend pnlClient As Panel
-        Protected Friend sptMain As Splitter
-        Protected Friend txtSearch As TextBox
-        Protected Friend btnSearch, btnUp, btnProperties, btnNew, btnList, btnRefresh, btnDelete, btnView, btnLevel As MNButton
-        Protected Friend tbs1, tbs2, tbs3, tbs4 As Label
-        Protected Friend cmTree As ContextMenu
-        Protected Friend mnuProperties, mnuSepProperties, mnuNew, mnuDelete As MNMenuItem
-        Protected Friend ReadOnly cmLevel As New ContextMenu
+        Public tvwMain As MNTreeView
+        Public lvwMain As MNListView
+        Public tbMain As MNToolBar
+        Public pnlBottom As Panel
+        Public pnlClient As Panel
+        Public sptMain As Splitter
+        Public txtSearch As TextBox
+        Public btnSearch, btnUp, btnProperties, btnNew, btnList, btnRefresh, btnDelete, btnView, btnLevel As MNButton
+        Public tbs1, tbs2, tbs3, tbs4 As Label
+        Public cmTree As ContextMenu
+        Public mnuProperties, mnuSepProperties, mnuNew, mnuDelete As MNMenuItem
+        Public ReadOnly cmLevel As New ContextMenu
         Private ReadOnly gImages As New SLImageContainer
         Private gLastMatch As Object
 
