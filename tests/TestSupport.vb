@@ -28,6 +28,7 @@ Public Module TestSupport
                           Catch ex As Exception
                               lError = ex
                           Finally
+                              CloseAll()
                               lDone.Set()
                           End Try
                       End Sub)
