@@ -104,6 +104,27 @@ Public Class TreeTests
     End Sub
 
     <Fact>
+    Public Sub UpRefreshListAndViewActOnTheSelectedNode()
+        Dim lIDs As Guid() = AddRestaurantSectionTable("UP1")
+        OnUi(Sub()
+                 Dim lTree = OpenTree()
+                 lTree.Locate(lIDs(2))
+                 lTree.btnUp.PerformClick()
+                 Assert.Equal(lIDs(1), lTree.SelectedTreeNode.ID)
+                 Execute("UPDATE rstSection SET NameA = 'صالة محدثة' WHERE ID = @p1", lIDs(1))
+                 lTree.btnRefresh.PerformClick()
+                 Assert.Equal(lIDs(1), lTree.SelectedTreeNode.ID)
+                 Assert.Contains("صالة محدثة", lTree.SelectedTreeNode.Text)
+                 lTree.btnList.PerformClick()
+                 Assert.True(lTree.lvwMain.Visible)
+                 Assert.Equal("UP1T", lTree.lvwMain.Items(0).Text)
+                 Dim lView As View = lTree.lvwMain.View
+                 lTree.btnView.PerformClick()
+                 Assert.NotEqual(lView, lTree.lvwMain.View)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LevelExpandsTheTreeToTheChosenDepth()
         Dim lIDs As Guid() = AddRestaurantSectionTable("LV1")
         OnUi(Sub()
