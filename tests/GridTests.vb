@@ -31,4 +31,32 @@ Public Class GridTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ActionKeepsItsExtraTables()
+        Dim lIDs As Guid() = AddRestaurantSectionTable("EX1")
+        Dim lExtra As Guid() = AddRestaurantSectionTable("EX2")
+        Dim lType As Guid = Guid.NewGuid()
+        Execute("INSERT INTO rstTableActionType (ID, Code, NameA, ActionCat) VALUES (@p1, 'EX', 'حجز', 0)", lType)
+        OnUi(Sub()
+                 Dim lForm As New RSTTableActionForm(RSTCommon.ActionType.CreateNew, Guid.Empty, lIDs(2))
+                 lForm.Show()
+                 Pump()
+                 lForm.ComboBox1.Value = lType
+                 Dim lRows As DataTable = lForm.ExtraTableDataGrid.GridBinder.Table
+                 Dim lNew As DataRow = lRows.NewRow()
+                 lNew("TAETrstTable_ID") = lExtra(2)
+                 lNew("TAETStartTime") = New DateTime(2026, 12, 14, 20, 0, 0)
+                 lNew("TAETEndTime") = New DateTime(2026, 12, 14, 22, 0, 0)
+                 lRows.Rows.Add(lNew)
+                 lForm.DataBinder.SaveButton.PerformClick()
+                 Dim lSaved As DataRow = Query("SELECT E.* FROM rstTableActionExtraTable E JOIN rstTableAction A ON A.ID = E.rstTableAction_ID WHERE A.rstTable_ID = @p1", lIDs(2)).Rows(0)
+                 Assert.Equal(lExtra(2), lSaved("rsttable_id"))
+                 Assert.Equal(New DateTime(2026, 12, 14, 22, 0, 0), lSaved("enddatetime"))
+                 lForm.DataBinder.RefreshButton.PerformClick()
+                 Assert.Equal(lExtra(2), lForm.ExtraTableDataGrid.GridBinder.Table.Rows(0)("TAETrstTable_ID"))
+                 ' Only the columns its PreparingGeneratedColumnStyles handler names are shown.
+                 Assert.False(lForm.ExtraTableDataGrid.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Name.Equals("TAETID", StringComparison.OrdinalIgnoreCase)).Visible)
+             End Sub)
+    End Sub
+
 End Class
