@@ -23,15 +23,21 @@ Namespace SharedLibrary
                 Dim m As Match = gProcCall.Match(lSql)
                 If m.Success Then lSql = "SELECT * FROM " & m.Groups(1).Value & "(" & m.Groups(2).Value & ")"
             End If
+            Return ReplaceMarks(lSql, Function(i) "@p" & (i + 1))
+        End Function
+
+        ''' <summary>Puts the replacement of each "?" outside quotes in its place, by the mark's index; Nothing keeps the mark.</summary>
+        Public Function ReplaceMarks(ByVal pSql As String, ByVal pReplacement As Func(Of Integer, String)) As String
             Dim lOut As New System.Text.StringBuilder
             Dim lInQuote As Boolean, lIndex As Integer
-            For Each c As Char In lSql
+            For Each c As Char In pSql
                 If c = "'"c Then lInQuote = Not lInQuote
-                If c = "?"c AndAlso Not lInQuote Then
-                    lIndex += 1
-                    lOut.Append("@p" & lIndex)
-                Else
+                Dim lText As String = If(c = "?"c AndAlso Not lInQuote, pReplacement(lIndex), Nothing)
+                If lText Is Nothing Then
                     lOut.Append(c)
+                Else
+                    lOut.Append(lText)
+                    lIndex += 1
                 End If
             Next
             Return lOut.ToString()
@@ -103,11 +109,8 @@ Namespace SharedLibrary
         End Class
 
         Public Shared Function RunStoredProcedureEx(ByVal pName As String, ByVal pInTransaction As Boolean, ByVal ParamArray pArguments() As Object) As StoredProcedureResult
-            Dim lMarks As New List(Of String)
-            For Each a As Object In pArguments
-                lMarks.Add("?")
-            Next
-            Return New StoredProcedureResult With {.DataSet = SLDb.Fill("SELECT * FROM " & pName & "(" & String.Join(", ", lMarks) & ")", pArguments)}
+            Dim lMarks As String = String.Join(", ", Enumerable.Repeat("?", pArguments.Length))
+            Return New StoredProcedureResult With {.DataSet = SLDb.Fill("SELECT * FROM " & pName & "(" & lMarks & ")", pArguments)}
         End Function
     End Class
 
@@ -134,18 +137,7 @@ Namespace SharedLibrary
     Public Class SLSql
         ''' <summary>Writes each value as a literal in place of the next "?".</summary>
         Public Shared Function AssignParameters(ByVal pSql As String, ByVal ParamArray pValues() As Object) As String
-            Dim lOut As New System.Text.StringBuilder
-            Dim lInQuote As Boolean, lIndex As Integer
-            For Each c As Char In pSql
-                If c = "'"c Then lInQuote = Not lInQuote
-                If c = "?"c AndAlso Not lInQuote AndAlso lIndex < pValues.Length Then
-                    lOut.Append(SLDb.Literal(pValues(lIndex)))
-                    lIndex += 1
-                Else
-                    lOut.Append(c)
-                End If
-            Next
-            Return lOut.ToString()
+            Return SLDb.ReplaceMarks(pSql, Function(i) If(i < pValues.Length, SLDb.Literal(pValues(i)), Nothing))
         End Function
     End Class
 

@@ -303,7 +303,7 @@ Namespace SharedLibrary
             Dim lID As Object = CurrentRowID
             Try
                 Using lConnection As NpgsqlConnection = SLDb.Open(), lTransaction As NpgsqlTransaction = lConnection.BeginTransaction()
-                    WriteRow(lConnection, lID, WriteValues(IsNewRow), IsNewRow)
+                    WriteRow(lConnection, UniqueTableName, DatabaseSideCommitter.SaveStoredProcedureName, lID, WriteValues(IsNewRow), IsNewRow)
                     For Each lDetail As SLDataBinder In DetailBinders
                         lDetail.WriteDetails(lConnection, lID)
                     Next
@@ -318,30 +318,30 @@ Namespace SharedLibrary
             Return True
         End Function
 
-        ''' <summary>Inserts or updates one row by its ID, or hands it as JSON to the save procedure.</summary>
-        Protected Sub WriteRow(ByVal pConnection As NpgsqlConnection, ByVal pID As Object, ByVal pValues As Dictionary(Of String, Object), ByVal pIsNew As Boolean)
-            Dim lTypes As DataTable = SLDb.Fill(pConnection, "SELECT * FROM " & UniqueTableName & " WHERE 1 = 0", Nothing).Tables(0)
+        ''' <summary>Inserts or updates one row of the table by its ID, or hands it as JSON to the save procedure where one is given.</summary>
+        Protected Shared Sub WriteRow(ByVal pConnection As NpgsqlConnection, ByVal pTable As String, ByVal pProcedure As String, ByVal pID As Object, ByVal pValues As Dictionary(Of String, Object), ByVal pIsNew As Boolean)
+            Dim lTypes As DataTable = SLDb.Fill(pConnection, "SELECT * FROM " & pTable & " WHERE 1 = 0", Nothing).Tables(0)
             Dim lColumns As New List(Of String), lArguments As New List(Of Object)
             For Each lPair As KeyValuePair(Of String, Object) In pValues
                 If Not lTypes.Columns.Contains(lPair.Key) Then Continue For
                 lColumns.Add(lTypes.Columns(lPair.Key).ColumnName)
                 lArguments.Add(ToColumnType(lPair.Value, lTypes.Columns(lPair.Key).DataType))
             Next
-            If Not String.IsNullOrEmpty(DatabaseSideCommitter.SaveStoredProcedureName) Then
+            If Not String.IsNullOrEmpty(pProcedure) Then
                 Dim lJson As New System.Text.StringBuilder("{""id"":" & Json(pID) & ",""isnew"":" & Json(pIsNew))
                 For i As Integer = 0 To lColumns.Count - 1
                     lJson.Append(",""" & lColumns(i).ToLowerInvariant() & """:" & Json(lArguments(i)))
                 Next
-                SLDb.Fill(pConnection, "SELECT * FROM " & DatabaseSideCommitter.SaveStoredProcedureName & "(?)", New Object() {lJson.Append("}").ToString()})
+                SLDb.Fill(pConnection, "SELECT * FROM " & pProcedure & "(?)", New Object() {lJson.Append("}").ToString()})
                 Return
             End If
             Dim lSql As String
             If pIsNew Then
-                lSql = "INSERT INTO " & UniqueTableName & " (ID" & String.Concat(lColumns.ConvertAll(Function(c) ", " & c)) & ") VALUES (?" & String.Concat(lColumns.ConvertAll(Function(c) ", ?")) & ")"
+                lSql = "INSERT INTO " & pTable & " (ID" & String.Concat(lColumns.ConvertAll(Function(c) ", " & c)) & ") VALUES (?" & String.Concat(lColumns.ConvertAll(Function(c) ", ?")) & ")"
                 lArguments.Insert(0, pID)
             Else
                 If lColumns.Count = 0 Then Return
-                lSql = "UPDATE " & UniqueTableName & " SET " & String.Join(", ", lColumns.ConvertAll(Function(c) c & " = ?")) & " WHERE ID = ?"
+                lSql = "UPDATE " & pTable & " SET " & String.Join(", ", lColumns.ConvertAll(Function(c) c & " = ?")) & " WHERE ID = ?"
                 lArguments.Add(pID)
             End If
             Using lCommand As NpgsqlCommand = SLDb.Command(pConnection, lSql, lArguments)

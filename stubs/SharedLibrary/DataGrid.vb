@@ -63,7 +63,7 @@ Namespace SharedLibrary
             For Each lSetting As DefaultColumnSettings In lSettings.OrderBy(Function(s) s.Order).ToList()
                 Dim lHidden As Boolean = Array.Exists(HiddenColumnNames, Function(n) String.Equals(n, lSetting.MappingName, StringComparison.OrdinalIgnoreCase))
                 Columns.Add(New DataGridViewTextBoxColumn With {.Name = lSetting.MappingName, .DataPropertyName = lSetting.MappingName,
-                    .HeaderText = lSetting.MappingName, .Width = lSetting.Width, .Visible = lSetting.Visible AndAlso Not lHidden AndAlso Not lDataColumn0(pTable, lSetting)})
+                    .HeaderText = lSetting.MappingName, .Width = lSetting.Width, .Visible = lSetting.Visible AndAlso Not lHidden AndAlso Not IsIDColumn(pTable, lSetting)})
             Next
             DataSource = pTable
             AllowUserToAddRows = GridBinder.IsAdditionAllowed
@@ -72,7 +72,7 @@ Namespace SharedLibrary
         End Sub
 
         ''' <summary>The first column is the row's ID and is not shown.</summary>
-        Private Shared Function lDataColumn0(ByVal pTable As DataTable, ByVal pSetting As DefaultColumnSettings) As Boolean
+        Private Shared Function IsIDColumn(ByVal pTable As DataTable, ByVal pSetting As DefaultColumnSettings) As Boolean
             Return pTable.Columns.Count > 0 AndAlso pTable.Columns(0).ColumnName = pSetting.MappingName
         End Function
 
@@ -207,21 +207,9 @@ Namespace SharedLibrary
                             End If
                         Next
                         lValues(ForiegnKeyName.English) = pMasterID
-                        WriteDetailRow(pConnection, lTable, lRow(0), lValues, lRow.RowState = DataRowState.Added)
+                        WriteRow(pConnection, lTable, "", lRow(0), lValues, lRow.RowState = DataRowState.Added)
                 End Select
             Next
-        End Sub
-
-        Private Sub WriteDetailRow(ByVal pConnection As NpgsqlConnection, ByVal pTable As String, ByVal pID As Object, ByVal pValues As Dictionary(Of String, Object), ByVal pIsNew As Boolean)
-            Dim lSaved As String = UniqueTableName, lProcedure As String = DatabaseSideCommitter.SaveStoredProcedureName
-            UniqueTableName = pTable
-            DatabaseSideCommitter.SaveStoredProcedureName = ""
-            Try
-                WriteRow(pConnection, pID, pValues, pIsNew)
-            Finally
-                UniqueTableName = lSaved
-                DatabaseSideCommitter.SaveStoredProcedureName = lProcedure
-            End Try
         End Sub
     End Class
 
