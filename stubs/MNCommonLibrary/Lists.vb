@@ -28,27 +28,15 @@ Namespace MNCommonLibrary
         Implements SLIBoundControl
 
         Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
-        Private ReadOnly gBinding As SLDataBindingBase
-        Private ReadOnly gGridHosting As SLGridHosting
+        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
+        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
         Private gShowing As Boolean
         Public Property Caption As DualStrings
 
         Public Sub New()
-            gBinding = New SLDataBindingBase(Me)
-            gGridHosting = New SLGridHosting(Me)
+            Binding = New SLDataBindingBase(Me)
+            GridHosting = New SLGridHosting(Me)
         End Sub
-
-        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
-            Get
-                Return gBinding
-            End Get
-        End Property
-
-        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-            Get
-                Return gGridHosting
-            End Get
-        End Property
 
         ''' <summary>The colour's ARGB number.</summary>
         Public Property Value As Object Implements SLIBoundControl.Value
@@ -92,8 +80,8 @@ Namespace MNCommonLibrary
 
         Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
         Public Event ValueChanged(ByVal sender As Object) Implements SLIDataRetrieverControl2.ValueChanged
-        Private ReadOnly gBinding As SLDataBindingBase
-        Private ReadOnly gGridHosting As SLGridHosting
+        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
+        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
         Private gShowing As Boolean
         Private gQuery As String = ""
         Private gRows As DataTable
@@ -104,22 +92,10 @@ Namespace MNCommonLibrary
         Public Property [ReadOnly] As Boolean
 
         Public Sub New()
-            gBinding = New SLDataBindingBase(Me)
-            gGridHosting = New SLGridHosting(Me)
+            Binding = New SLDataBindingBase(Me)
+            GridHosting = New SLGridHosting(Me)
             DropDownStyle = ComboBoxStyle.DropDownList
         End Sub
-
-        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
-            Get
-                Return gBinding
-            End Get
-        End Property
-
-        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-            Get
-                Return gGridHosting
-            End Get
-        End Property
 
         Public Property QueryStatment As String
             Get
@@ -250,9 +226,7 @@ Namespace MNCommonLibrary
             Dim lForm As SLITypeEditForm = OpenNewItemForm()
             Dim lID As Object = If(lForm Is Nothing, Nothing, MNNewItem.Open(lForm, ""))
             If lID IsNot Nothing Then gRows = SLDb.Fill(gQuery).Tables(0)
-            gShowing = True
             RebuildItems()
-            gShowing = False
             Value = lID
         End Sub
 
@@ -318,8 +292,8 @@ Namespace MNCommonLibrary
 
         Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
         Public Event ValueChanged(ByVal sender As Object) Implements SLIDataRetrieverControl2.ValueChanged
-        Private ReadOnly gBinding As SLDataBindingBase
-        Private ReadOnly gGridHosting As SLGridHosting
+        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
+        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
         Private gShowing As Boolean
         Private gQuery As String = ""
         Private gRows As DataTable
@@ -330,8 +304,8 @@ Namespace MNCommonLibrary
         Public Property [ReadOnly] As Boolean
 
         Public Sub New()
-            gBinding = New SLDataBindingBase(Me)
-            gGridHosting = New SLGridHosting(Me)
+            Binding = New SLDataBindingBase(Me)
+            GridHosting = New SLGridHosting(Me)
             DropDownStyle = ComboBoxStyle.DropDown
         End Sub
 
@@ -344,18 +318,6 @@ Namespace MNCommonLibrary
                 gColumnWidths = value
                 If gRows IsNot Nothing Then ReloadRows()
             End Set
-        End Property
-
-        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
-            Get
-                Return gBinding
-            End Get
-        End Property
-
-        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-            Get
-                Return gGridHosting
-            End Get
         End Property
 
         Public Property QueryStatment As String
@@ -506,27 +468,15 @@ Namespace MNCommonLibrary
         Implements SLIBoundControl, ISupportInitialize
 
         Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
-        Private ReadOnly gBinding As SLDataBindingBase
-        Private ReadOnly gGridHosting As SLGridHosting
+        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
+        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
         Private gShowing As Boolean
         Public Property AutoTextKey As AutoTextKeyEnum
 
         Public Sub New()
-            gBinding = New SLDataBindingBase(Me)
-            gGridHosting = New SLGridHosting(Me)
+            Binding = New SLDataBindingBase(Me)
+            GridHosting = New SLGridHosting(Me)
         End Sub
-
-        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
-            Get
-                Return gBinding
-            End Get
-        End Property
-
-        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-            Get
-                Return gGridHosting
-            End Get
-        End Property
 
         Public Property Value As Object Implements SLIBoundControl.Value
             Get
@@ -612,8 +562,8 @@ Namespace MNCommonLibrary
         Implements SLIBoundControl
 
         Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
-        Private ReadOnly gBinding As SLDataBindingBase
-        Private ReadOnly gGridHosting As SLGridHosting
+        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
+        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
         Public Property ImageContainer As SLImageContainer
         Public Property ImageIndexOffset As Integer
         Public Property Value As Object Implements SLIBoundControl.Value
@@ -621,21 +571,9 @@ Namespace MNCommonLibrary
         Public Property [ReadOnly] As Boolean = True
 
         Public Sub New()
-            gBinding = New SLDataBindingBase(Me)
-            gGridHosting = New SLGridHosting(Me)
+            Binding = New SLDataBindingBase(Me)
+            GridHosting = New SLGridHosting(Me)
         End Sub
-
-        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
-            Get
-                Return gBinding
-            End Get
-        End Property
-
-        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-            Get
-                Return gGridHosting
-            End Get
-        End Property
 
         Public Sub ShowValue(ByVal pValue As Object) Implements SLIBoundControl.ShowValue
             Value = pValue

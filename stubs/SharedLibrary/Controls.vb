@@ -44,28 +44,16 @@ Namespace SharedLibrary
 
         Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
         Private Shared ReadOnly gErrors As New ErrorProvider
-        Private ReadOnly gBinding As SLDataBindingBase
-        Private ReadOnly gGridHosting As SLGridHosting
+        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
+        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
         Protected gShowing As Boolean
         Public Property Caption As DualStrings
         Public Property CueBanner As DualStrings
 
         Public Sub New()
-            gBinding = New SLDataBindingBase(Me)
-            gGridHosting = New SLGridHosting(Me)
+            Binding = New SLDataBindingBase(Me)
+            GridHosting = New SLGridHosting(Me)
         End Sub
-
-        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
-            Get
-                Return gBinding
-            End Get
-        End Property
-
-        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-            Get
-                Return gGridHosting
-            End Get
-        End Property
 
         Public Overridable Property Value As Object Implements SLIBoundControl.Value
             Get
