@@ -48,28 +48,28 @@ Public Class RSTSectionForm
             ' unlisted columns keep their generated order and width.
             ColumnName = Column.MappingName.ToLower
             Select Case ColumnName
-            Case "tblCode".ToLower
+            Case "rsttCode".ToLower
                 Column.Order = 0
                 Column.Width = 30
-            Case "rstPersonNo".ToLower
+            Case "rsttPersonNo".ToLower
                 Column.Order = 1
                 Column.Width = 100
-            Case "rstMaxPersonNo".ToLower
+            Case "rsttMaxPersonNo".ToLower
                 Column.Order = 2
                 Column.Width = 130
-            Case "rstCurrentPersonNo".ToLower
+            Case "rsttCurrentPersonNo".ToLower
                 Column.Order = 3
                 Column.Width = 130
-            Case "tblrstSection_ID_Value".ToLower
+            Case "rsttrstSection_ID_Value".ToLower
                 Column.Order = 4
                 Column.Width = 100
-            Case "rstStatus_Value".ToLower
+            Case "rsttStatus_Value".ToLower
                 Column.Order = 5
                 Column.Width = 100
-            Case "rstStatusTime".ToLower
+            Case "rsttStatusTime".ToLower
                 Column.Order = 6
                 Column.Width = 100
-            Case "rstRemarks".ToLower
+            Case "rsttRemarks".ToLower
                 Column.Order = 7
                 Column.Width = 150
             End Select

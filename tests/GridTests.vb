@@ -24,6 +24,15 @@ Public Class GridTests
                  Assert.Equal(3, Query("SELECT Status FROM rstTable WHERE Code = 'GR1T2'").Rows(0)(0))
                  Assert.Equal("زاوية", Query("SELECT Remarks FROM rstTable WHERE ID = @p1", lFirst(2)).Rows(0)(0))
                  Assert.Equal(2, lForm.MnDataGrid1.GridBinder.Table.Rows.Count)
+                 ' The handler orders and sizes the columns; the section's own column is hidden.
+                 Dim lShown As String() = lForm.MnDataGrid1.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Name.ToLower()).ToArray()
+                 Assert.Equal({"rsttcode", "rsttpersonno", "rsttmaxpersonno", "rsttcurrentpersonno", "rsttstatus_value", "rsttstatustime", "rsttremarks"}, lShown.Take(7))
+                 Assert.Equal(30, lForm.MnDataGrid1.Columns("rsttCode").Width)
+
+                 lForm.MnDataGrid1.GridBinder.Table.Select("rsttCode = 'GR1T2'")(0).Delete()
+                 lBinder.SaveButton.PerformClick()
+                 Assert.Equal(0, Query("SELECT * FROM rstTable WHERE Code = 'GR1T2'").Rows.Count)
+                 Assert.Equal(1, lForm.MnDataGrid1.GridBinder.Table.Rows.Count)
 
                  lBinder.NavigateTo(lSecond(1), SharedLibrary.SLDataBinder.RowNotFoundHandlingType.None)
                  Assert.Equal("GR2T", lForm.MnDataGrid1.GridBinder.Table.Rows(0)("rsttCode"))
@@ -55,7 +64,8 @@ Public Class GridTests
                  lForm.DataBinder.RefreshButton.PerformClick()
                  Assert.Equal(lExtra(2), lForm.ExtraTableDataGrid.GridBinder.Table.Rows(0)("TAETrstTable_ID"))
                  ' Only the columns its PreparingGeneratedColumnStyles handler names are shown.
-                 Assert.False(lForm.ExtraTableDataGrid.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.Name.Equals("TAETID", StringComparison.OrdinalIgnoreCase)).Visible)
+                 Dim lShown As String() = lForm.ExtraTableDataGrid.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Name.ToLower()).ToArray()
+                 Assert.Equal({"taetrsttable_id_value", "taetstartdate", "taetstarttime", "taetenddate", "taetendtime"}, lShown)
              End Sub)
     End Sub
 

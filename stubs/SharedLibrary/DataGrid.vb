@@ -41,29 +41,42 @@ Namespace SharedLibrary
             RowHeadersWidth = 24
         End Sub
 
-        ''' <summary>Shows the binder's rows: the hosted controls' columns, then the generated ones in their prepared order.</summary>
+        ''' <summary>
+        ''' Shows the binder's rows: a column for each hosted control (a hosted list's column is named
+        ''' after its column with "_Value" and shows the item's text) and for each other column, all in
+        ''' the order, width and visibility that PreparingGeneratedColumnStyles gives them.
+        ''' </summary>
         Public Sub Bind(ByVal pTable As DataTable)
             DataSource = Nothing
             Columns.Clear()
-            Dim lHosted As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            Dim lHosted As New Dictionary(Of String, SLIBoundControl)(StringComparer.OrdinalIgnoreCase)
+            Dim lSettings As New DefaultColumnSettingsCollection
             For Each lControl As SLIBoundControl In HostedControls
                 Dim lName As String = lControl.Binding.ReadColumnName
                 If Not pTable.Columns.Contains(lName) Then Continue For
-                lHosted.Add(lName)
-                Dim lCaption As Object = CallByName(lControl, "Caption", CallType.Get)
-                Dim lColumn As New DataGridViewTextBoxColumn With {.Name = lName, .DataPropertyName = lName, .Tag = lControl,
-                    .HeaderText = If(lCaption Is Nothing, lName, lCaption.ToString()), .ReadOnly = CBool(CallByName(lControl, "ReadOnly", CallType.Get))}
-                Columns.Add(lColumn)
+                If TypeOf lControl Is ComboBox Then lName &= "_Value"
+                lHosted(lName) = lControl
+                lSettings.Add(New DefaultColumnSettings(lName, lSettings.Count))
             Next
-            Dim lSettings As New DefaultColumnSettingsCollection
             For Each lDataColumn As DataColumn In pTable.Columns
-                If Not lHosted.Contains(lDataColumn.ColumnName) Then lSettings.Add(New DefaultColumnSettings(lDataColumn.ColumnName, lSettings.Count + Columns.Count))
+                If Not lHosted.Values.Any(Function(c) String.Equals(c.Binding.ReadColumnName, lDataColumn.ColumnName, StringComparison.OrdinalIgnoreCase)) Then
+                    lSettings.Add(New DefaultColumnSettings(lDataColumn.ColumnName, lSettings.Count))
+                End If
             Next
             RaiseEvent PreparingGeneratedColumnStyles(Me, lSettings)
             For Each lSetting As DefaultColumnSettings In lSettings.OrderBy(Function(s) s.Order).ToList()
                 Dim lHidden As Boolean = Array.Exists(HiddenColumnNames, Function(n) String.Equals(n, lSetting.MappingName, StringComparison.OrdinalIgnoreCase))
-                Columns.Add(New DataGridViewTextBoxColumn With {.Name = lSetting.MappingName, .DataPropertyName = lSetting.MappingName,
-                    .HeaderText = lSetting.MappingName, .Width = lSetting.Width, .Visible = lSetting.Visible AndAlso Not lHidden AndAlso Not IsIDColumn(pTable, lSetting)})
+                Dim lColumn As New DataGridViewTextBoxColumn With {.Name = lSetting.MappingName, .DataPropertyName = lSetting.MappingName,
+                    .HeaderText = lSetting.MappingName, .Width = lSetting.Width, .Visible = lSetting.Visible AndAlso Not lHidden AndAlso Not IsIDColumn(pTable, lSetting)}
+                Dim lControl As SLIBoundControl = Nothing
+                If lHosted.TryGetValue(lSetting.MappingName, lControl) Then
+                    Dim lCaption As Object = CallByName(lControl, "Caption", CallType.Get)
+                    lColumn.Tag = lControl
+                    lColumn.DataPropertyName = lControl.Binding.ReadColumnName
+                    If lCaption IsNot Nothing Then lColumn.HeaderText = lCaption.ToString()
+                    lColumn.ReadOnly = CBool(CallByName(lControl, "ReadOnly", CallType.Get))
+                End If
+                Columns.Add(lColumn)
             Next
             DataSource = pTable
             AllowUserToAddRows = GridBinder.IsAdditionAllowed
