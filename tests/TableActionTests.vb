@@ -36,17 +36,11 @@ Public Class TableActionTests
 
                  lForm.DataBinder.PrepareActionMenu()
                  Assert.False(lForm.mnuEndAction.Visible)
-                 Dim lTimer As New System.Windows.Forms.Timer With {.Interval = 100}
                  Dim lPrinted As Integer = -1
-                 AddHandler lTimer.Tick, Sub()
-                                             Dim lLabel = OpenForm(Of LabelPrinter.LPMainForm)()
-                                             If lLabel Is Nothing Then Return
-                                             lTimer.Stop()
-                                             lPrinted = CType(lLabel.LabelGrid.DataSource, DataTable).Rows.Count
-                                             lLabel.Close()
-                                         End Sub
-                 lTimer.Start()
-                 lForm.mnuPrint.PerformClick()
+                 AnswerDialog("LPMainForm", Sub(f)
+                                                lPrinted = CType(CType(f, LabelPrinter.LPMainForm).LabelGrid.DataSource, DataTable).Rows.Count
+                                                f.Close()
+                                            End Sub, Sub() lForm.mnuPrint.PerformClick())
                  Assert.Equal(1, lPrinted)
                  lForm.Close()
              End Sub)
@@ -73,6 +67,93 @@ Public Class TableActionTests
                  Assert.Contains("طلب العملية أكبر من بداية العملية", lMessage)
                  Assert.Equal(0, Query("SELECT * FROM rstTableAction WHERE rstTable_ID = @p1", lIDs(2)).Rows.Count)
                  lForm.Close()
+             End Sub)
+    End Sub
+
+    ''' <summary>Adds an action on the table with the given times and opens it in the card.</summary>
+    Private Shared Function OpenAction(ByVal pTable As Guid, ByVal pStart As Object, ByVal pRequestEnd As Object, ByVal pEnd As Object) As RSTTableActionForm
+        Dim lID As Guid = Guid.NewGuid()
+        Execute("INSERT INTO rstTableAction (ID, rstTable_ID, rstTableActionType_ID, RequestDate, RequestTime, StartDate, StartTime, RequestEndDate, RequestEndTime, EndDate, EndTime) " &
+                "VALUES (@p1, @p2, @p3, @p4, @p4, @p5, @p5, @p6, @p6, @p7, @p7)", lID, pTable, AddActionType(), New DateTime(2026, 12, 14, 18, 0, 0), pStart, pRequestEnd, pEnd)
+        Dim lForm As New RSTTableActionForm(RSTCommon.ActionType.NavigateTo, lID, Guid.Empty)
+        lForm.Show()
+        Pump()
+        Return lForm
+    End Function
+
+    <Fact>
+    Public Sub TimersAndIconFollowTheLatestStage()
+        Dim lTable As Guid = AddRestaurantSectionTable("AC3")(2)
+        Dim lStart As New DateTime(2026, 12, 14, 19, 0, 0)
+        Dim lRequestEnd As DateTime = lStart.Add(New TimeSpan(2, 5, 7))
+        OnUi(Sub()
+                 Dim lForm As RSTTableActionForm = OpenAction(lTable, DBNull.Value, DBNull.Value, DBNull.Value)
+                 Assert.Equal("rstTableActionIconPlaning", lForm.pbxIcon.HSImage.Tag)
+
+                 ' Open: Timer1 counts from the start.
+                 lForm = OpenAction(lTable, DateTime.Now.Subtract(New TimeSpan(2, 5, 7)), DBNull.Value, DBNull.Value)
+                 Assert.Equal("rstTableActionIconTakenPlace", lForm.pbxIcon.HSImage.Tag)
+                 Assert.True(lForm.Timer1.Enabled)
+                 Assert.False(lForm.MnLabel1.Visible)
+                 Threading.Thread.Sleep(300)
+                 Pump()
+                 Assert.Matches("^02:05:\d\d$", lForm.TimerLabel.Text)
+
+                 ' End requested: start to end request is fixed and Timer2 counts from the end request.
+                 lForm = OpenAction(lTable, lStart, lRequestEnd, DBNull.Value)
+                 Assert.Equal("rstTableActionPleaseEnd", lForm.pbxIcon.HSImage.Tag)
+                 Assert.Equal("02:05:07", lForm.TimerLabel.Text)
+                 Assert.Equal(Color.Red, lForm.TimerLabel.ForeColor)
+                 Assert.False(lForm.Timer1.Enabled)
+                 Assert.True(lForm.Timer2.Enabled)
+
+                 ' Finished: both spans are fixed and red.
+                 lForm = OpenAction(lTable, lStart, lRequestEnd, lRequestEnd.Add(New TimeSpan(1, 2, 3, 4)))
+                 Assert.Equal("rstTableActionIconFinished", lForm.pbxIcon.HSImage.Tag)
+                 Assert.Equal("02:05:07", lForm.TimerLabel.Text)
+                 Assert.Equal("01 | 02:03:04", lForm.MnLabel1.Text)
+                 Assert.Equal(Color.Red, lForm.MnLabel1.ForeColor)
+                 Assert.False(lForm.Timer1.Enabled OrElse lForm.Timer2.Enabled)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ActionMenuCopiesTheReferenceAndOpensTheType()
+        Dim lTable As Guid = AddRestaurantSectionTable("AC4")(2)
+        OnUi(Sub()
+                 Dim lForm As RSTTableActionForm = OpenAction(lTable, DBNull.Value, DBNull.Value, DBNull.Value)
+                 Dim lMenu As ContextMenu = lForm.DataBinder.PrepareActionMenu()
+                 lMenu.MenuItems("EntityReferenceCopyMenuItem").PerformClick()
+                 Assert.Contains(lForm.DataBinder.CurrentRowID.ToString(), Clipboard.GetText())
+
+                 lMenu.MenuItems("ParentMenuItem").PerformClick()
+                 Pump()
+                 Assert.Equal(lForm.ComboBox1.Value, OpenForm(Of RSTTableActionTypeForm)().MasterDataBinder.CurrentRowID)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SecurityLevelAndAttachmentsAreKeptWithTheAction()
+        Dim lTable As Guid = AddRestaurantSectionTable("AC5")(2)
+        Dim lFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "AC5.txt")
+        IO.File.WriteAllText(lFile, "AC5")
+        OnUi(Sub()
+                 Dim lForm As RSTTableActionForm = OpenAction(lTable, DBNull.Value, DBNull.Value, DBNull.Value)
+                 AnswerDialog("SecurityLevelForm", Sub(f)
+                                                       CType(f.Controls("LevelComboBox"), ComboBox).SelectedValue = 3
+                                                       f.DialogResult = DialogResult.OK
+                                                   End Sub, Sub() lForm.DataBinder.SecurityLevelButton.PerformClick())
+                 lForm.DataBinder.SaveButton.PerformClick()
+                 Assert.Equal(3, Query("SELECT SeLevel FROM rstTableAction WHERE ID = @p1", lForm.DataBinder.CurrentRowID).Rows(0)(0))
+
+                 Dim lListed As String = ""
+                 AnswerDialog("AttachmentForm", Sub(f)
+                                                    CType(f, MNCommonLibrary.AttachmentForm).AddFile(lFile)
+                                                    lListed = CType(f, MNCommonLibrary.AttachmentForm).FileList.Items(0).ToString()
+                                                    f.Close()
+                                                End Sub, Sub() lForm.DataBinder.AttachmentButton.PerformClick())
+                 Assert.Equal("AC5.txt", lListed)
+                 Assert.Equal(1, Query("SELECT * FROM seAttachment WHERE TableName = 'rstTableAction' AND Row_ID = @p1", lForm.DataBinder.CurrentRowID).Rows.Count)
              End Sub)
     End Sub
 

@@ -77,6 +77,24 @@ Public Module TestSupport
         Return lText
     End Function
 
+    ''' <summary>Runs the action; when a dialog of that name shows, it is handed to pAnswer, which closes it.</summary>
+    Public Sub AnswerDialog(ByVal pName As String, ByVal pAnswer As Action(Of Form), ByVal pAction As Action)
+        Dim lTimer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler lTimer.Tick, Sub()
+                                    Dim lDialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Name = pName)
+                                    If lDialog Is Nothing Then Return
+                                    lTimer.Stop()
+                                    pAnswer(lDialog)
+                                End Sub
+        lTimer.Start()
+        Try
+            pAction()
+        Finally
+            lTimer.Stop()
+            lTimer.Dispose()
+        End Try
+    End Sub
+
     Public Function Query(ByVal pSql As String, ByVal ParamArray pValues() As Object) As DataTable
         Using lConnection As New NpgsqlConnection(ConnectionString), lCommand As New NpgsqlCommand(pSql, lConnection), lAdapter As New NpgsqlDataAdapter(lCommand)
             For i As Integer = 0 To pValues.Length - 1

@@ -62,6 +62,36 @@ Namespace MNCommonLibrary
         Public Sub New()
             ButtonPanel.Controls.Add(SecurityLevelButton)
             ButtonPanel.Controls.Add(AttachmentButton)
+            AddHandler SecurityLevelButton.Click, AddressOf ChooseSecurityLevel
+            AddHandler AttachmentButton.Click, AddressOf ShowAttachments
+        End Sub
+
+        ''' <summary>Asks for a level of seSecurityLevel; it is kept in the current row and written with it.</summary>
+        Private Sub ChooseSecurityLevel()
+            Dim lRow As DataRow = CurrentRow
+            If lRow Is Nothing OrElse SecurityLevelColumnName Is Nothing Then Return
+            Using lForm As New Form With {.Name = "SecurityLevelForm", .Text = SecurityLevelButton.Text, .ClientSize = New Size(240, 56), .StartPosition = FormStartPosition.CenterParent}
+                Dim lLevels As New ComboBox With {.Name = "LevelComboBox", .Dock = DockStyle.Top, .DropDownStyle = ComboBoxStyle.DropDownList, .DisplayMember = "Name", .ValueMember = "Level",
+                    .DataSource = SLDb.Fill("SELECT Level, Name FROM seSecurityLevel ORDER BY Level").Tables(0)}
+                lForm.Controls.Add(lLevels)
+                lForm.Controls.Add(New Button With {.Name = "OKButton", .Text = SLLocalization.SwitchStrings("موافق", "OK"), .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK})
+                AddHandler lForm.Shown, Sub() If Not IsDBNull(lRow(SecurityLevelColumnName.Arabic)) Then lLevels.SelectedValue = lRow(SecurityLevelColumnName.Arabic)
+                If lForm.ShowDialog() = DialogResult.OK AndAlso lLevels.SelectedValue IsNot Nothing Then lRow(SecurityLevelColumnName.Arabic) = lLevels.SelectedValue
+            End Using
+        End Sub
+
+        Protected Overrides Function WriteValues(ByVal pIsNew As Boolean) As Dictionary(Of String, Object)
+            Dim lValues As Dictionary(Of String, Object) = MyBase.WriteValues(pIsNew)
+            If SecurityLevelColumnName IsNot Nothing Then lValues(SecurityLevelColumnName.English) = CurrentRow(SecurityLevelColumnName.Arabic)
+            Return lValues
+        End Function
+
+        ''' <summary>Lists the current row's files in seAttachment; Add stores a chosen file with them.</summary>
+        Private Sub ShowAttachments()
+            If CurrentRow Is Nothing OrElse IsNewRow Then Return
+            Using lForm As New AttachmentForm(UniqueTableName, SLData.nzGUID(CurrentRowID))
+                lForm.ShowDialog()
+            End Using
         End Sub
 
         Public Property ShowSecurityLevelButton As Boolean
@@ -81,6 +111,45 @@ Namespace MNCommonLibrary
                 AttachmentButton.Visible = value
             End Set
         End Property
+    End Class
+
+    ''' <summary>The files attached to one row of a table.</summary>
+    Public Class AttachmentForm
+        Inherits Form
+        Private ReadOnly gTableName As String
+        Private ReadOnly gRowID As Guid
+        Public ReadOnly FileList As New ListBox With {.Name = "FileList", .Dock = DockStyle.Fill}
+        Public ReadOnly AddButton As New Button With {.Name = "AddButton", .Text = SLLocalization.SwitchStrings("إضافة", "Add"), .Dock = DockStyle.Bottom}
+
+        Public Sub New(ByVal pTableName As String, ByVal pRowID As Guid)
+            gTableName = pTableName
+            gRowID = pRowID
+            Name = "AttachmentForm"
+            Text = SLLocalization.SwitchStrings("المرفقات", "Attachments")
+            ClientSize = New Size(300, 240)
+            StartPosition = FormStartPosition.CenterParent
+            Controls.Add(FileList)
+            Controls.Add(AddButton)
+            AddHandler AddButton.Click, Sub()
+                                            Using lDialog As New OpenFileDialog
+                                                If lDialog.ShowDialog(Me) = DialogResult.OK Then AddFile(lDialog.FileName)
+                                            End Using
+                                        End Sub
+            LoadFiles()
+        End Sub
+
+        Public Sub AddFile(ByVal pPath As String)
+            SLDb.Execute("INSERT INTO seAttachment (ID, TableName, Row_ID, FileName, Content) VALUES (?, ?, ?, ?, ?)",
+                         Guid.NewGuid(), gTableName, gRowID, IO.Path.GetFileName(pPath), IO.File.ReadAllBytes(pPath))
+            LoadFiles()
+        End Sub
+
+        Private Sub LoadFiles()
+            FileList.Items.Clear()
+            For Each lRow As DataRow In SLDb.Fill("SELECT FileName FROM seAttachment WHERE TableName = ? AND Row_ID = ? ORDER BY FileName", gTableName, gRowID).Tables(0).Rows
+                FileList.Items.Add(lRow(0))
+            Next
+        End Sub
     End Class
 
     Public Class MNTextBox

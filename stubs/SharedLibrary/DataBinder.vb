@@ -284,7 +284,7 @@ Namespace SharedLibrary
         End Function
 
         ''' <summary>The values this binder writes: each WriteColumnName with its control's value.</summary>
-        Protected Function WriteValues(ByVal pIsNew As Boolean) As Dictionary(Of String, Object)
+        Protected Overridable Function WriteValues(ByVal pIsNew As Boolean) As Dictionary(Of String, Object)
             Dim lValues As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
             For Each lBinding As SLDataBindingBase In Bindings
                 If String.IsNullOrEmpty(lBinding.WriteColumnName) OrElse lBinding.HasAttribute(SLDataBindingBase.BindingAttributeEnum.ReadOnly) Then Continue For
