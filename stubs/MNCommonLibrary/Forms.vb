@@ -76,7 +76,7 @@ Namespace MNCommonLibrary
                 lForm.Controls.Add(lLevels)
                 lForm.Controls.Add(New Button With {.Name = "OKButton", .Text = SLLocalization.SwitchStrings("موافق", "OK"), .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK})
                 AddHandler lForm.Shown, Sub() If Not IsDBNull(lRow(SecurityLevelColumnName.Arabic)) Then lLevels.SelectedValue = lRow(SecurityLevelColumnName.Arabic)
-                If lForm.ShowDialog() = DialogResult.OK AndAlso lLevels.SelectedValue IsNot Nothing Then lRow(SecurityLevelColumnName.Arabic) = lLevels.SelectedValue
+                If lForm.ShowDialog(FindForm()) = DialogResult.OK AndAlso lLevels.SelectedValue IsNot Nothing Then lRow(SecurityLevelColumnName.Arabic) = lLevels.SelectedValue
             End Using
         End Sub
 
@@ -90,7 +90,7 @@ Namespace MNCommonLibrary
         Private Sub ShowAttachments()
             If CurrentRow Is Nothing OrElse IsNewRow Then Return
             Using lForm As New AttachmentForm(UniqueTableName, SLData.nzGUID(CurrentRowID))
-                lForm.ShowDialog()
+                lForm.ShowDialog(FindForm())
             End Using
         End Sub
 

@@ -156,10 +156,15 @@ Namespace SharedLibrary
         End Enum
         Public Property ColorBrightness As Brightness
 
+        ''' <summary>The list holds the named colours.</summary>
         Public Sub New()
             DropDownStyle = ComboBoxStyle.DropDownList
+            For Each lKnown As KnownColor In [Enum].GetValues(GetType(KnownColor))
+                If Not Color.FromKnownColor(lKnown).IsSystemColor AndAlso lKnown <> KnownColor.Transparent Then Items.Add(Color.FromKnownColor(lKnown))
+            Next
         End Sub
 
+        ''' <summary>The chosen colour; a colour that is not in the list chooses none.</summary>
         Public Property Color As Color
             Get
                 If TypeOf SelectedItem Is Color Then Return CType(SelectedItem, Color)
@@ -172,9 +177,15 @@ Namespace SharedLibrary
                         Return
                     End If
                 Next
-                SelectedIndex = Items.Add(value)
+                SelectedIndex = -1
             End Set
         End Property
+
+        ''' <summary>Delete clears the choice.</summary>
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If e.KeyCode = Keys.Delete Then SelectedIndex = -1
+            MyBase.OnKeyDown(e)
+        End Sub
     End Class
 
     Public Class SLListBoxBase

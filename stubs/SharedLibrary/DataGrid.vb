@@ -43,7 +43,7 @@ Namespace SharedLibrary
 
         ''' <summary>
         ''' Shows the binder's rows: a column for each hosted control (a hosted list's column is named
-        ''' after its column with "_Value" and shows the item's text) and for each other column, all in
+        ''' by its GridValueColumnName, or else after its column with "_Value", and shows the item's text) and for each other column, all in
         ''' the order, width and visibility that PreparingGeneratedColumnStyles gives them.
         ''' </summary>
         Public Sub Bind(ByVal pTable As DataTable)
@@ -54,7 +54,10 @@ Namespace SharedLibrary
             For Each lControl As SLIBoundControl In HostedControls
                 Dim lName As String = lControl.Binding.ReadColumnName
                 If Not pTable.Columns.Contains(lName) Then Continue For
-                If TypeOf lControl Is ComboBox Then lName &= "_Value"
+                If TypeOf lControl Is ComboBox Then
+                    Dim lValueName As Reflection.PropertyInfo = lControl.GetType().GetProperty("GridValueColumnName")
+                    lName = If(lValueName Is Nothing OrElse String.IsNullOrEmpty(CStr(lValueName.GetValue(lControl, Nothing))), lName & "_Value", CStr(lValueName.GetValue(lControl, Nothing)))
+                End If
                 lHosted(lName) = lControl
                 lSettings.Add(New DefaultColumnSettings(lName, lSettings.Count))
             Next
@@ -151,7 +154,7 @@ Namespace SharedLibrary
                 Dim lOK As New Button With {.Text = SLLocalization.SwitchStrings("موافق", "OK"), .Dock = DockStyle.Bottom, .DialogResult = DialogResult.OK, .Name = "OKButton"}
                 lForm.Controls.Add(lList)
                 lForm.Controls.Add(lOK)
-                If lForm.ShowDialog() <> DialogResult.OK Then Return
+                If lForm.ShowDialog(FindForm()) <> DialogResult.OK Then Return
                 For i As Integer = 0 To lList.Items.Count - 1
                     Columns(i).Visible = lList.GetItemChecked(i)
                 Next
