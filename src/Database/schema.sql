@@ -68,8 +68,11 @@ CREATE VIEW vrrstTableAction AS
            RequestEndDate AS TARequestEndDate, RequestEndTime AS TARequestEndTime, RequestEndRemarks AS TARequestEndRemarks,
            EndDate AS TAEndDate, EndTime AS TAEndTime, EndRemarks AS TAEndRemarks, Remarks AS TARemarks, SeLevel,
            EditDate AS TAEditDate, EditDate AS TAEditTime, coalesce(StartTime, RequestTime) AS TAActionTime,
-           coalesce(EndTime, localtimestamp) - StartTime AS TADuration
+           timestamp '1900-01-01' + (coalesce(EndTime, localtimestamp) - StartTime) AS TADuration
     FROM rstTableAction;
+-- The rows of the table action processing grid: each action with its table's restaurant and section.
+CREATE VIEW vrrstTableActionInfo AS
+    SELECT TA.*, T.* FROM vrrstTableAction TA LEFT JOIN vrstTableInfo T ON (TA.TArstTable_ID = T.rstTable_ID);
 CREATE VIEW vrrstTableActionExtraTable AS
     SELECT E.ID AS TAETID, E.rstTableAction_ID, E.rstTable_ID AS TAETrstTable_ID,
            E.StartDateTime AS TAETStartDate, E.StartDateTime AS TAETStartTime, E.EndDateTime AS TAETEndDate, E.EndDateTime AS TAETEndTime
@@ -154,4 +157,35 @@ RETURNS TABLE (Code varchar, Restaurant varchar, Section varchar, TableCode varc
     FROM rstTableAction A LEFT JOIN vrstTableInfo I ON I.rstTable_ID = A.rstTable_ID
          LEFT JOIN rstTableActionType T ON T.ID = A.rstTableActionType_ID
     WHERE A.ID = pID;
+$$ LANGUAGE sql STABLE;
+
+-- The table actions that pass the processing form's filters, taken in the order of its arguments.
+-- An empty filter (NULL or '') matches every action. A date filter compares the day, a time filter
+-- the time of day, a duration filter the span (a duration is kept as 1900-01-01 plus the span).
+-- Security levels and action types come as comma-separated lists.
+CREATE FUNCTION sprHandleTableAction(pFromCode text, pToCode text,
+    pFromEditDate timestamp, pToEditDate timestamp, pFromEditTime timestamp, pToEditTime timestamp,
+    pTable_ID uuid, pColor bigint,
+    pFromActionDate timestamp, pToActionDate timestamp, pFromActionTime timestamp, pToActionTime timestamp,
+    pFromDuration timestamp, pToDuration timestamp, pSeLevels text, pActionTypes text, pRemarks text)
+RETURNS SETOF vrrstTableActionInfo AS $$
+    SELECT A.* FROM vrrstTableActionInfo A LEFT JOIN rstTableActionType T ON T.ID = A.TAActionType_ID
+    WHERE (coalesce(pFromCode, '') = '' OR (len(A.TACode), A.TACode) >= (len(pFromCode), pFromCode))
+      AND (coalesce(pToCode, '') = '' OR (len(A.TACode), A.TACode) <= (len(pToCode), pToCode))
+      AND (pFromEditDate IS NULL OR A.TAEditDate::date >= pFromEditDate::date)
+      AND (pToEditDate IS NULL OR A.TAEditDate::date <= pToEditDate::date)
+      AND (pFromEditTime IS NULL OR A.TAEditTime::time >= pFromEditTime::time)
+      AND (pToEditTime IS NULL OR A.TAEditTime::time <= pToEditTime::time)
+      AND (pTable_ID IS NULL OR A.TArstTable_ID = pTable_ID)
+      AND (pColor IS NULL OR T.ActionColor = pColor)
+      AND (pFromActionDate IS NULL OR A.TAActionTime::date >= pFromActionDate::date)
+      AND (pToActionDate IS NULL OR A.TAActionTime::date <= pToActionDate::date)
+      AND (pFromActionTime IS NULL OR A.TAActionTime::time >= pFromActionTime::time)
+      AND (pToActionTime IS NULL OR A.TAActionTime::time <= pToActionTime::time)
+      AND (pFromDuration IS NULL OR A.TADuration - timestamp '1900-01-01' >= pFromDuration::time - time '00:00')
+      AND (pToDuration IS NULL OR A.TADuration - timestamp '1900-01-01' <= pToDuration::time - time '00:00')
+      AND (coalesce(pSeLevels, '') = '' OR A.SeLevel::text = ANY (string_to_array(pSeLevels, ',')))
+      AND (coalesce(pActionTypes, '') = '' OR A.TAActionType_ID::text = ANY (string_to_array(pActionTypes, ',')))
+      AND (coalesce(pRemarks, '') = '' OR A.TARemarks ILIKE '%' || pRemarks || '%')
+    ORDER BY len(A.TACode), A.TACode;
 $$ LANGUAGE sql STABLE;
