@@ -56,24 +56,10 @@ Public Module TestSupport
     ''' <summary>Runs the action; the message box it shows is answered and its text given back ("" when none showed).</summary>
     Public Function AnswerMessage(ByVal pAnswer As DialogResult, ByVal pAction As Action) As String
         Dim lText As String = ""
-        Dim lTimer As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler lTimer.Tick, Sub()
-                                    For Each lForm As Form In Application.OpenForms
-                                        Dim lMessage As SharedLibrary.SLMessageForm = TryCast(lForm, SharedLibrary.SLMessageForm)
-                                        If lMessage IsNot Nothing Then
-                                            lText = lMessage.MessageLabel.Text
-                                            lMessage.DialogResult = pAnswer
-                                            Exit For
-                                        End If
-                                    Next
-                                End Sub
-        lTimer.Start()
-        Try
-            pAction()
-        Finally
-            lTimer.Stop()
-            lTimer.Dispose()
-        End Try
+        AnswerDialog("SLMessageForm", Sub(f)
+                                          lText = CType(f, SharedLibrary.SLMessageForm).MessageLabel.Text
+                                          f.DialogResult = pAnswer
+                                      End Sub, pAction)
         Return lText
     End Function
 
