@@ -12,13 +12,19 @@ Public Class ProcessingTests
         Return lIDs
     End Function
 
-    ''' <summary>Opens the form on the table, sets the other filters, presses View and answers the actions shown.</summary>
-    Private Shared Function View(ByVal pTable As Guid, ByVal pFilters As Action(Of RSTTableActionProccessForm)) As Guid()
+    ''' <summary>Opens the form on the table, sets the other filters and presses View.</summary>
+    Private Shared Function OpenAndView(ByVal pTable As Guid, ByVal pFilters As Action(Of RSTTableActionProccessForm)) As RSTTableActionProccessForm
         Dim lForm As New RSTTableActionProccessForm
         lForm.Show()
         lForm.TableLookup.Value = pTable
         pFilters(lForm)
         lForm.btnView.PerformClick()
+        Return lForm
+    End Function
+
+    ''' <summary>The actions that View shows with these filters.</summary>
+    Private Shared Function View(ByVal pTable As Guid, ByVal pFilters As Action(Of RSTTableActionProccessForm)) As Guid()
+        Dim lForm As RSTTableActionProccessForm = OpenAndView(pTable, pFilters)
         Dim lShown As Guid() = lForm.MnDataGrid1.GridBinder.Table.Rows.Cast(Of DataRow)().Select(Function(r) CType(r("TAID"), Guid)).ToArray()
         lForm.Close()
         Return lShown
@@ -52,10 +58,7 @@ Public Class ProcessingTests
     Public Sub OpenShowsTheChosenActionInItsCard()
         Dim lIDs As Guid() = AddTwoActions("PR2")
         OnUi(Sub()
-                 Dim lForm As New RSTTableActionProccessForm
-                 lForm.Show()
-                 lForm.TableLookup.Value = lIDs(0)
-                 lForm.btnView.PerformClick()
+                 Dim lForm As RSTTableActionProccessForm = OpenAndView(lIDs(0), Sub(f) Return)
                  lForm.MnDataGrid1.CurrentCell = lForm.MnDataGrid1.Rows(1).Cells("TACode")
                  lForm.mnuOpenAction.PerformClick()
                  Pump()
@@ -67,11 +70,7 @@ Public Class ProcessingTests
     Public Sub ColumnsPrintAndCloseWorkOnTheShownRows()
         Dim lIDs As Guid() = AddTwoActions("PR3")
         OnUi(Sub()
-                 Dim lForm As New RSTTableActionProccessForm
-                 lForm.Show()
-                 lForm.TableLookup.Value = lIDs(0)
-                 lForm.txtAddress.Text = "قهوة"
-                 lForm.btnView.PerformClick()
+                 Dim lForm As RSTTableActionProccessForm = OpenAndView(lIDs(0), Sub(f) f.txtAddress.Text = "قهوة")
                  Dim lShown As String() = lForm.MnDataGrid1.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Name.ToLower()).ToArray()
                  Assert.Equal({"tacode", "tarsttable_id_valuev", "taactiontype_id_valuev", "tamr", "taactiontime", "taduration", "taedittime", "selevel", "taremarks"}, lShown)
 
