@@ -73,27 +73,116 @@ Namespace MNCommonLibrary
         End Sub
     End Class
 
-    ''' <summary>A combo box of fixed ValueItems or of its query's rows (value, caption[, relation column]).</summary>
-    Public Class MNCustomizedComboBox
+    ''' <summary>
+    ''' The common part of the bound lists: Value is the chosen item's value, and choosing "New..."
+    ''' creates a new item.
+    ''' </summary>
+    Public MustInherit Class MNBoundListBase
         Inherits ComboBox
-        Implements SLIBoundControl, SLIDataRetrieverControl2, ISupportInitialize
+        Implements SLIBoundControl, SLIDataRetrieverControl2, SLIListControl
 
         Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
         Public Event ValueChanged(ByVal sender As Object) Implements SLIDataRetrieverControl2.ValueChanged
         Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
         Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-        Private gShowing As Boolean
-        Private gQuery As String = ""
-        Private gRows As DataTable
-        Private gMaster As Control
-        Public ReadOnly Relation As New SLControlRelation
+        Protected gShowing As Boolean
         Public Property Caption As DualStrings
-        Public Property GridValueColumnName As String = ""
+        Public Property GridValueColumnName As String = "" Implements SLIListControl.GridValueColumnName
         Public Property [ReadOnly] As Boolean
 
         Public Sub New()
             Binding = New SLDataBindingBase(Me)
             GridHosting = New SLGridHosting(Me)
+        End Sub
+
+        ''' <summary>The value an item of the list stands for; Nothing for "New..." or no item.</summary>
+        Protected MustOverride Function ItemValue(ByVal pItem As Object) As Object
+
+        Protected MustOverride Sub CreateNewItem()
+
+        Public Property Value As Object Implements SLIBoundControl.Value
+            Get
+                Return ItemValue(SelectedItem)
+            End Get
+            Set(ByVal value As Object)
+                Dim lIndex As Integer = IndexOfValue(value)
+                SelectedIndex = lIndex
+                If lIndex < 0 AndAlso DropDownStyle <> ComboBoxStyle.DropDownList Then Text = ""
+            End Set
+        End Property
+
+        Public ReadOnly Property MasterValue As Object Implements SLIDataRetrieverControl2.MasterValue
+            Get
+                Return Value
+            End Get
+        End Property
+
+        Protected Function IndexOfValue(ByVal pValue As Object) As Integer
+            If SLData.IsVoid(pValue) Then Return -1
+            For i As Integer = 0 To Items.Count - 1
+                Dim lValue As Object = ItemValue(Items(i))
+                If lValue IsNot Nothing AndAlso lValue.ToString() = pValue.ToString() Then Return i
+            Next
+            Return -1
+        End Function
+
+        ''' <summary>Lists the items, "New..." last where wanted, keeping the value and without counting as the user's choice.</summary>
+        Protected Sub ShowItems(ByVal pItems As IEnumerable(Of Object), ByVal pWithNewItem As Boolean)
+            Dim lValue As Object = Value
+            gShowing = True
+            Try
+                BeginUpdate()
+                Items.Clear()
+                For Each lItem As Object In pItems
+                    Items.Add(lItem)
+                Next
+                If pWithNewItem Then Items.Add(MNNewItem.Caption)
+                EndUpdate()
+                Value = lValue
+            Finally
+                gShowing = False
+            End Try
+        End Sub
+
+        Public Sub ShowValue(ByVal pValue As Object) Implements SLIBoundControl.ShowValue
+            gShowing = True
+            Try
+                Value = pValue
+            Finally
+                gShowing = False
+            End Try
+            RaiseEvent ValueChanged(Me)
+        End Sub
+
+        Public Overridable Function DisplayText(ByVal pValue As Object) As String Implements SLIBoundControl.DisplayText
+            Dim lIndex As Integer = IndexOfValue(pValue)
+            If lIndex >= 0 Then Return Items(lIndex).ToString()
+            Return If(SLData.IsVoid(pValue), "", pValue.ToString())
+        End Function
+
+        Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            If SelectedItem Is MNNewItem.Caption Then
+                CreateNewItem()
+                Return
+            End If
+            If gShowing Then Return
+            RaiseEvent ValueUpdated(Me)
+            RaiseEvent ValueChanged(Me)
+        End Sub
+    End Class
+
+    ''' <summary>A combo box of fixed ValueItems or of its query's rows (value, caption[, relation column]).</summary>
+    Public Class MNCustomizedComboBox
+        Inherits MNBoundListBase
+        Implements ISupportInitialize
+
+        Private gQuery As String = ""
+        Private gRows As DataTable
+        Private gMaster As Control
+        Public ReadOnly Relation As New SLControlRelation
+
+        Public Sub New()
             DropDownStyle = ComboBoxStyle.DropDownList
         End Sub
 
@@ -129,12 +218,6 @@ Namespace MNCommonLibrary
             Return pRelatedControl.MasterValue
         End Function
 
-        Public ReadOnly Property MasterValue As Object Implements SLIDataRetrieverControl2.MasterValue
-            Get
-                Return Value
-            End Get
-        End Property
-
         Protected Overridable ReadOnly Property CanCreateItems As Boolean
             Get
                 Return False
@@ -144,85 +227,40 @@ Namespace MNCommonLibrary
         ''' <summary>Lists the query's rows that match the master's value (all of them when it is empty and the relation is ignored).</summary>
         Protected Sub RebuildItems()
             If gRows Is Nothing Then Return
-            Dim lValue As Object = Value
             Dim lFilter As Object = Nothing, lFiltered As Boolean = False
             If gMaster IsNot Nothing AndAlso Not String.IsNullOrEmpty(Relation.ForeignColumnName) Then
                 lFilter = GetMasterValueForRelatedControl(CType(gMaster, SLIDataRetrieverControl2))
                 lFiltered = Not SLData.IsVoid(lFilter) OrElse Relation.EmptyMasterValueAction = SLControlRelation.EmptyMasterValueActionEnum.ShowNothing
             End If
-            gShowing = True
-            Try
-                BeginUpdate()
-                Items.Clear()
-                For Each lRow As DataRow In gRows.Rows
-                    If lFiltered AndAlso (SLData.IsVoid(lFilter) OrElse lRow(Relation.ForeignColumnName).ToString() <> lFilter.ToString()) Then Continue For
-                    Items.Add(New SLListBoxBase.ValueItem(lRow(0), New DualStrings(lRow(1).ToString())))
-                Next
-                If CanCreateItems Then Items.Add(MNNewItem.Caption)
-                EndUpdate()
-                Value = lValue
-            Finally
-                gShowing = False
-            End Try
+            Dim lItems As New List(Of Object)
+            For Each lRow As DataRow In gRows.Rows
+                If lFiltered AndAlso (SLData.IsVoid(lFilter) OrElse lRow(Relation.ForeignColumnName).ToString() <> lFilter.ToString()) Then Continue For
+                lItems.Add(New SLListBoxBase.ValueItem(lRow(0), New DualStrings(lRow(1).ToString())))
+            Next
+            ShowItems(lItems, CanCreateItems)
         End Sub
 
-        Public Property Value As Object Implements SLIBoundControl.Value
-            Get
-                Dim lItem As SLListBoxBase.ValueItem = TryCast(SelectedItem, SLListBoxBase.ValueItem)
-                If lItem Is Nothing Then Return Nothing
-                Return lItem.Value
-            End Get
-            Set(ByVal value As Object)
-                SelectedIndex = IndexOfValue(value)
-            End Set
-        End Property
-
-        Private Function IndexOfValue(ByVal pValue As Object) As Integer
-            If SLData.IsVoid(pValue) Then Return -1
-            For i As Integer = 0 To Items.Count - 1
-                Dim lItem As SLListBoxBase.ValueItem = TryCast(Items(i), SLListBoxBase.ValueItem)
-                If lItem IsNot Nothing AndAlso lItem.Value.ToString() = pValue.ToString() Then Return i
-            Next
-            Return -1
+        Protected Overrides Function ItemValue(ByVal pItem As Object) As Object
+            Dim lItem As SLListBoxBase.ValueItem = TryCast(pItem, SLListBoxBase.ValueItem)
+            If lItem Is Nothing Then Return Nothing
+            Return lItem.Value
         End Function
 
-        Public Sub ShowValue(ByVal pValue As Object) Implements SLIBoundControl.ShowValue
-            gShowing = True
-            Try
-                Value = pValue
-            Finally
-                gShowing = False
-            End Try
-            RaiseEvent ValueChanged(Me)
-        End Sub
-
-        Public Function DisplayText(ByVal pValue As Object) As String Implements SLIBoundControl.DisplayText
-            Dim lIndex As Integer = IndexOfValue(pValue)
-            If lIndex >= 0 Then Return Items(lIndex).ToString()
-            If gRows IsNot Nothing AndAlso Not SLData.IsVoid(pValue) Then
+        ''' <summary>A value that the relation leaves out of the list still shows its name.</summary>
+        Public Overrides Function DisplayText(ByVal pValue As Object) As String
+            If IndexOfValue(pValue) < 0 AndAlso gRows IsNot Nothing AndAlso Not SLData.IsVoid(pValue) Then
                 For Each lRow As DataRow In gRows.Rows
                     If lRow(0).ToString() = pValue.ToString() Then Return lRow(1).ToString()
                 Next
             End If
-            Return If(SLData.IsVoid(pValue), "", pValue.ToString())
+            Return MyBase.DisplayText(pValue)
         End Function
-
-        Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            If SelectedItem Is MNNewItem.Caption Then
-                CreateNewItem()
-                Return
-            End If
-            If gShowing Then Return
-            RaiseEvent ValueUpdated(Me)
-            RaiseEvent ValueChanged(Me)
-        End Sub
 
         Protected Overridable Function OpenNewItemForm() As SLITypeEditForm
             Return Nothing
         End Function
 
-        Private Sub CreateNewItem()
+        Protected Overrides Sub CreateNewItem()
             Dim lForm As SLITypeEditForm = OpenNewItemForm()
             Dim lID As Object = If(lForm Is Nothing, Nothing, MNNewItem.Open(lForm, ""))
             If lID IsNot Nothing Then gRows = SLDb.Fill(gQuery).Tables(0)
@@ -263,8 +301,7 @@ Namespace MNCommonLibrary
 
     ''' <summary>A box with a drop-down of its query's rows; Value is the first column; a typed code or name picks the row.</summary>
     Public Class MNSpecializedLookupBox
-        Inherits ComboBox
-        Implements SLIBoundControl, SLIDataRetrieverControl2
+        Inherits MNBoundListBase
 
         Public Class ColumnInfo
             Public ReadOnly Name As String
@@ -290,22 +327,12 @@ Namespace MNCommonLibrary
             End Function
         End Class
 
-        Public Event ValueUpdated(ByVal sender As Object) Implements SLIBoundControl.ValueUpdated
-        Public Event ValueChanged(ByVal sender As Object) Implements SLIDataRetrieverControl2.ValueChanged
-        Public ReadOnly Property Binding As SLDataBindingBase Implements SLIBoundControl.Binding
-        Public ReadOnly Property GridHosting As SLGridHosting Implements SLIBoundControl.GridHosting
-        Private gShowing As Boolean
         Private gQuery As String = ""
         Private gRows As DataTable
         Public ReadOnly Captions As New List(Of ColumnInfo)
         Private gColumnWidths As Integer()
-        Public Property Caption As DualStrings
-        Public Property GridValueColumnName As String = ""
-        Public Property [ReadOnly] As Boolean
 
         Public Sub New()
-            Binding = New SLDataBindingBase(Me)
-            GridHosting = New SLGridHosting(Me)
             DropDownStyle = ComboBoxStyle.DropDown
         End Sub
 
@@ -352,87 +379,30 @@ Namespace MNCommonLibrary
             End Get
         End Property
 
-        ''' <summary>The shown columns: those with a width above 0 (all when no widths are given).</summary>
+        ''' <summary>A column is shown when its width is above 0 (all are when no widths are given).</summary>
+        Private Function IsShownColumn(ByVal pIndex As Integer) As Boolean
+            Return ColumnWidths Is Nothing OrElse (pIndex < ColumnWidths.Length AndAlso ColumnWidths(pIndex) > 0)
+        End Function
+
+        ''' <summary>The texts of the shown columns.</summary>
         Private Function RowText(ByVal pRow As DataRow) As String
             Dim lParts As New List(Of String)
             For i As Integer = 0 To pRow.Table.Columns.Count - 1
-                If ColumnWidths Is Nothing OrElse (i < ColumnWidths.Length AndAlso ColumnWidths(i) > 0) Then lParts.Add(pRow(i).ToString())
+                If IsShownColumn(i) Then lParts.Add(pRow(i).ToString())
             Next
             Return String.Join(" - ", lParts)
         End Function
 
         Private Sub ReloadRows()
-            Dim lValue As Object = Value
             gRows = SLDb.Fill(gQuery).Tables(0)
-            gShowing = True
-            Try
-                BeginUpdate()
-                Items.Clear()
-                For Each lRow As DataRow In gRows.Rows
-                    Items.Add(New RowItem(lRow, RowText(lRow)))
-                Next
-                Items.Add(MNNewItem.Caption)
-                EndUpdate()
-                Value = lValue
-            Finally
-                gShowing = False
-            End Try
+            ShowItems(gRows.Rows.Cast(Of DataRow)().Select(Function(r) CObj(New RowItem(r, RowText(r)))), True)
         End Sub
 
-        Public Property Value As Object Implements SLIBoundControl.Value
-            Get
-                Dim lItem As RowItem = TryCast(SelectedItem, RowItem)
-                If lItem Is Nothing Then Return Nothing
-                Return lItem.Row(0)
-            End Get
-            Set(ByVal value As Object)
-                Dim lIndex As Integer = IndexOfValue(value)
-                SelectedIndex = lIndex
-                If lIndex < 0 Then Text = ""
-            End Set
-        End Property
-
-        Public ReadOnly Property MasterValue As Object Implements SLIDataRetrieverControl2.MasterValue
-            Get
-                Return Value
-            End Get
-        End Property
-
-        Private Function IndexOfValue(ByVal pValue As Object) As Integer
-            If SLData.IsVoid(pValue) Then Return -1
-            For i As Integer = 0 To Items.Count - 1
-                Dim lItem As RowItem = TryCast(Items(i), RowItem)
-                If lItem IsNot Nothing AndAlso lItem.Row(0).ToString() = pValue.ToString() Then Return i
-            Next
-            Return -1
+        Protected Overrides Function ItemValue(ByVal pItem As Object) As Object
+            Dim lItem As RowItem = TryCast(pItem, RowItem)
+            If lItem Is Nothing Then Return Nothing
+            Return lItem.Row(0)
         End Function
-
-        Public Sub ShowValue(ByVal pValue As Object) Implements SLIBoundControl.ShowValue
-            gShowing = True
-            Try
-                Value = pValue
-            Finally
-                gShowing = False
-            End Try
-            RaiseEvent ValueChanged(Me)
-        End Sub
-
-        Public Function DisplayText(ByVal pValue As Object) As String Implements SLIBoundControl.DisplayText
-            Dim lIndex As Integer = IndexOfValue(pValue)
-            If lIndex >= 0 Then Return Items(lIndex).ToString()
-            Return If(SLData.IsVoid(pValue), "", pValue.ToString())
-        End Function
-
-        Protected Overrides Sub OnSelectedIndexChanged(ByVal e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            If SelectedItem Is MNNewItem.Caption Then
-                CreateNewItem(gTypedText)
-                Return
-            End If
-            If gShowing Then Return
-            RaiseEvent ValueUpdated(Me)
-            RaiseEvent ValueChanged(Me)
-        End Sub
 
         Private gTypedText As String = ""
 
@@ -446,8 +416,7 @@ Namespace MNCommonLibrary
                 Dim lItem As RowItem = TryCast(Items(i), RowItem)
                 If lItem Is Nothing Then Continue For
                 For c As Integer = 0 To lItem.Row.Table.Columns.Count - 1
-                    If (ColumnWidths Is Nothing OrElse (c < ColumnWidths.Length AndAlso ColumnWidths(c) > 0)) AndAlso
-                        String.Equals(lItem.Row(c).ToString().Trim(), gTypedText, StringComparison.OrdinalIgnoreCase) Then
+                    If IsShownColumn(c) AndAlso String.Equals(lItem.Row(c).ToString().Trim(), gTypedText, StringComparison.OrdinalIgnoreCase) Then
                         SelectedIndex = i
                         Return
                     End If
@@ -455,9 +424,10 @@ Namespace MNCommonLibrary
             Next
         End Sub
 
-        Private Sub CreateNewItem(ByVal pText As String)
-            Dim lForm As SLITypeEditForm = CreateForm(SLSpecializeHelper.ActionEnum.AddNew, pText)
-            Dim lID As Object = If(lForm Is Nothing, Nothing, MNNewItem.Open(lForm, pText))
+        ''' <summary>"New..." opens the card with the typed text.</summary>
+        Protected Overrides Sub CreateNewItem()
+            Dim lForm As SLITypeEditForm = CreateForm(SLSpecializeHelper.ActionEnum.AddNew, gTypedText)
+            Dim lID As Object = If(lForm Is Nothing, Nothing, MNNewItem.Open(lForm, gTypedText))
             If lID IsNot Nothing Then ReloadRows()
             Value = lID
         End Sub

@@ -14,6 +14,11 @@ Namespace SharedLibrary
         Event ValueUpdated(ByVal sender As Object)
     End Interface
 
+    ''' <summary>A bound list: its grid column is named GridValueColumnName and shows the chosen item's text.</summary>
+    Public Interface SLIListControl
+        ReadOnly Property GridValueColumnName As String
+    End Interface
+
     Public Class SLDataBindingBase
         <Flags()> Public Enum BindingAttributeEnum
             None = 0

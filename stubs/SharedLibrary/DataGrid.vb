@@ -54,10 +54,8 @@ Namespace SharedLibrary
             For Each lControl As SLIBoundControl In HostedControls
                 Dim lName As String = lControl.Binding.ReadColumnName
                 If Not pTable.Columns.Contains(lName) Then Continue For
-                If TypeOf lControl Is ComboBox Then
-                    Dim lValueName As Reflection.PropertyInfo = lControl.GetType().GetProperty("GridValueColumnName")
-                    lName = If(lValueName Is Nothing OrElse String.IsNullOrEmpty(CStr(lValueName.GetValue(lControl, Nothing))), lName & "_Value", CStr(lValueName.GetValue(lControl, Nothing)))
-                End If
+                Dim lList As SLIListControl = TryCast(lControl, SLIListControl)
+                If lList IsNot Nothing Then lName = If(String.IsNullOrEmpty(lList.GridValueColumnName), lName & "_Value", lList.GridValueColumnName)
                 lHosted(lName) = lControl
                 lSettings.Add(New DefaultColumnSettings(lName, lSettings.Count))
             Next
