@@ -81,6 +81,25 @@ Public Module TestSupport
         End Try
     End Sub
 
+    ''' <summary>Types the text into a grid's cell as a user does (a list's cell: chooses the item of that text from its drop-down, or types it).</summary>
+    Public Sub TypeCell(ByVal pGrid As DataGridView, ByVal pRow As Integer, ByVal pColumn As String, ByVal pText As String)
+        pGrid.CurrentCell = pGrid.Rows(pRow).Cells(pColumn)
+        Assert.True(pGrid.BeginEdit(True), pColumn & " can't be edited")
+        Dim lList As ComboBox = TryCast(pGrid.EditingControl, ComboBox)
+        If lList IsNot Nothing AndAlso lList.FindStringExact(pText) >= 0 Then
+            lList.SelectedIndex = lList.FindStringExact(pText)
+        Else
+            pGrid.EditingControl.Text = pText
+        End If
+        Assert.True(pGrid.EndEdit())
+    End Sub
+
+    ''' <summary>Presses a key on the control, as the keyboard does.</summary>
+    Public Sub PressKey(ByVal pControl As Control, ByVal pKey As Keys)
+        pControl.Focus()
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pControl, New Object() {New KeyEventArgs(pKey)})
+    End Sub
+
     Public Function Query(ByVal pSql As String, ByVal ParamArray pValues() As Object) As DataTable
         Using lConnection As New NpgsqlConnection(ConnectionString), lCommand As New NpgsqlCommand(pSql, lConnection), lAdapter As New NpgsqlDataAdapter(lCommand)
             For i As Integer = 0 To pValues.Length - 1

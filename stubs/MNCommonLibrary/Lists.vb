@@ -154,6 +154,11 @@ Namespace MNCommonLibrary
             RaiseEvent ValueChanged(Me)
         End Sub
 
+        ''' <summary>The texts of the items, less "New...".</summary>
+        Public Function ItemTexts() As String() Implements SLIListControl.ItemTexts
+            Return Items.Cast(Of Object)().Where(Function(i) ItemValue(i) IsNot Nothing).Select(Function(i) i.ToString()).ToArray()
+        End Function
+
         Public Overridable Function DisplayText(ByVal pValue As Object) As String Implements SLIBoundControl.DisplayText
             Dim lIndex As Integer = IndexOfValue(pValue)
             If lIndex >= 0 Then Return Items(lIndex).ToString()

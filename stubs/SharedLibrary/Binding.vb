@@ -14,9 +14,10 @@ Namespace SharedLibrary
         Event ValueUpdated(ByVal sender As Object)
     End Interface
 
-    ''' <summary>A bound list: its grid column is named GridValueColumnName and shows the chosen item's text.</summary>
+    ''' <summary>A bound list: its grid column is named GridValueColumnName, shows the chosen item's text and offers the items' texts.</summary>
     Public Interface SLIListControl
         ReadOnly Property GridValueColumnName As String
+        Function ItemTexts() As String()
     End Interface
 
     Public Class SLDataBindingBase

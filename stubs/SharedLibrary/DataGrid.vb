@@ -33,6 +33,7 @@ Namespace SharedLibrary
         Public Property HostedControlsVisible As Boolean = True
         Public Property BufferedRowsCount As Integer
         Public Property RowContextMenu As ContextMenu
+        Private gTable As DataTable
 
         Public Sub New()
             GridBinder.Grid = Me
@@ -43,11 +44,14 @@ Namespace SharedLibrary
 
         ''' <summary>
         ''' Shows the binder's rows: a column for each hosted control (a hosted list's column is named
-        ''' by its GridValueColumnName, or else after its column with "_Value", and shows the item's text) and for each other column, all in
-        ''' the order, width and visibility that PreparingGeneratedColumnStyles gives them.
+        ''' by its GridValueColumnName, or else after its column with "_Value", shows the item's text and
+        ''' offers the list's items) and for each other column, all in the order, width and visibility that
+        ''' PreparingGeneratedColumnStyles gives them. Each grid row holds its DataRow in its Tag.
         ''' </summary>
         Public Sub Bind(ByVal pTable As DataTable)
-            DataSource = Nothing
+            gTable = pTable
+            AllowUserToAddRows = False
+            Rows.Clear()
             Columns.Clear()
             Dim lHosted As New Dictionary(Of String, SLIBoundControl)(StringComparer.OrdinalIgnoreCase)
             Dim lSettings As New DefaultColumnSettingsCollection
@@ -68,27 +72,64 @@ Namespace SharedLibrary
             For Each lSetting As DefaultColumnSettings In lSettings.OrderBy(Function(s) s.Order).ToList()
                 Dim lHidden As Boolean = Array.Exists(HiddenColumnNames, Function(n) String.Equals(n, lSetting.MappingName, StringComparison.OrdinalIgnoreCase))
                 Dim lColumn As New DataGridViewTextBoxColumn With {.Name = lSetting.MappingName, .DataPropertyName = lSetting.MappingName,
-                    .HeaderText = lSetting.MappingName, .Width = lSetting.Width, .Visible = lSetting.Visible AndAlso Not lHidden AndAlso Not IsIDColumn(pTable, lSetting)}
+                    .HeaderText = lSetting.MappingName, .Width = lSetting.Width, .Visible = lSetting.Visible AndAlso Not lHidden AndAlso Not IsIDColumn(pTable, lSetting.MappingName)}
                 Dim lControl As SLIBoundControl = Nothing
                 If lHosted.TryGetValue(lSetting.MappingName, lControl) Then
                     Dim lCaption As Object = CallByName(lControl, "Caption", CallType.Get)
                     lColumn.Tag = lControl
                     lColumn.DataPropertyName = lControl.Binding.ReadColumnName
                     If lCaption IsNot Nothing Then lColumn.HeaderText = lCaption.ToString()
-                    lColumn.ReadOnly = CBool(CallByName(lControl, "ReadOnly", CallType.Get))
+                    ' A column whose control writes nothing shows what is saved and takes no typing.
+                    lColumn.ReadOnly = CBool(CallByName(lControl, "ReadOnly", CallType.Get)) OrElse String.IsNullOrEmpty(lControl.Binding.WriteColumnName)
+                    lColumn.CellTemplate = New SLHostedCell
                 End If
+                lColumn.ValueType = pTable.Columns(lColumn.DataPropertyName).DataType
                 Columns.Add(lColumn)
             Next
-            DataSource = pTable
+            For Each lRow As DataRow In pTable.Rows
+                Dim lGridRow As DataGridViewRow = Rows(Rows.Add())
+                lGridRow.Tag = lRow
+                For Each lColumn As DataGridViewColumn In Columns
+                    lGridRow.Cells(lColumn.Index).Value = lRow(lColumn.DataPropertyName)
+                Next
+            Next
             AllowUserToAddRows = GridBinder.IsAdditionAllowed
             AllowUserToDeleteRows = GridBinder.IsDeleteAllowed
             [ReadOnly] = Not GridBinder.IsUpdateAllowed AndAlso Not GridBinder.IsAdditionAllowed
         End Sub
 
-        ''' <summary>The first column is the row's ID and is not shown.</summary>
-        Private Shared Function IsIDColumn(ByVal pTable As DataTable, ByVal pSetting As DefaultColumnSettings) As Boolean
-            Return pTable.Columns.Count > 0 AndAlso pTable.Columns(0).ColumnName = pSetting.MappingName
+        ''' <summary>The first column is the row's ID; it and the other generated columns holding IDs are not shown.</summary>
+        Private Shared Function IsIDColumn(ByVal pTable As DataTable, ByVal pName As String) As Boolean
+            Return pTable.Columns.Contains(pName) AndAlso (pTable.Columns(pName).Ordinal = 0 OrElse pTable.Columns(pName).DataType Is GetType(Guid))
         End Function
+
+        ''' <summary>
+        ''' Ends the edit and writes the grid's rows to the binder's table: a row the user typed in the new
+        ''' row gets a new DataRow with a new ID (one left empty gets none), a changed cell changes its
+        ''' DataRow, and a DataRow whose grid row the user deleted is deleted.
+        ''' </summary>
+        Friend Sub WriteRowsToTable()
+            EndEdit()
+            Dim lShown As New HashSet(Of DataRow)
+            For Each lGridRow As DataGridViewRow In Rows
+                If lGridRow.IsNewRow Then Continue For
+                Dim lRow As DataRow = TryCast(lGridRow.Tag, DataRow)
+                If lRow Is Nothing Then
+                    If lGridRow.Cells.Cast(Of DataGridViewCell)().All(Function(c) SLData.IsVoid(c.Value)) Then Continue For
+                    lRow = gTable.NewRow()
+                    gTable.Rows.Add(lRow)
+                    lGridRow.Tag = lRow
+                End If
+                lShown.Add(lRow)
+                For Each lColumn As DataGridViewColumn In Columns
+                    Dim lValue As Object = If(lGridRow.Cells(lColumn.Index).Value, DBNull.Value)
+                    If lColumn.DataPropertyName <> gTable.Columns(0).ColumnName AndAlso Not Equals(lRow(lColumn.DataPropertyName), lValue) Then lRow(lColumn.DataPropertyName) = lValue
+                Next
+            Next
+            For Each lRow As DataRow In gTable.Rows.Cast(Of DataRow)().ToList()
+                If lRow.RowState <> DataRowState.Deleted AndAlso Not lShown.Contains(lRow) Then lRow.Delete()
+            Next
+        End Sub
 
         ''' <summary>A hosted list shows its item's text rather than the stored value.</summary>
         Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
@@ -98,17 +139,6 @@ Namespace SharedLibrary
                 e.FormattingApplied = True
             End If
             MyBase.OnCellFormatting(e)
-        End Sub
-
-        ''' <summary>A typed text in a hosted column is read by its control into the stored value.</summary>
-        Protected Overrides Sub OnCellParsing(ByVal e As DataGridViewCellParsingEventArgs)
-            Dim lControl As SLIBoundControl = TryCast(Columns(e.ColumnIndex).Tag, SLIBoundControl)
-            If lControl IsNot Nothing Then
-                lControl.Value = e.Value
-                e.Value = If(SLData.IsVoid(lControl.Value), CObj(DBNull.Value), lControl.Value)
-                e.ParsingApplied = True
-            End If
-            MyBase.OnCellParsing(e)
         End Sub
 
         Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
@@ -137,8 +167,8 @@ Namespace SharedLibrary
         ''' <summary>The row of the binder's table under the current cell.</summary>
         Public ReadOnly Property CurrentDataRow As DataRow
             Get
-                If CurrentRow Is Nothing OrElse CurrentRow.IsNewRow Then Return Nothing
-                Return CType(CurrentRow.DataBoundItem, DataRowView).Row
+                If CurrentRow Is Nothing Then Return Nothing
+                Return TryCast(CurrentRow.Tag, DataRow)
             End Get
         End Property
 
@@ -207,7 +237,7 @@ Namespace SharedLibrary
 
         Protected Overrides Sub WriteDetails(ByVal pConnection As NpgsqlConnection, ByVal pMasterID As Object)
             If gTable Is Nothing OrElse Grid Is Nothing Then Return
-            Grid.EndEdit()
+            Grid.WriteRowsToTable()
             Dim lTable As String = TargetTable
             For Each lRow As DataRow In gTable.Rows
                 Select Case lRow.RowState
@@ -224,6 +254,114 @@ Namespace SharedLibrary
                         WriteRow(pConnection, lTable, "", lRow(0), lValues, lRow.RowState = DataRowState.Added)
                 End Select
             Next
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' The cell of a hosted control's column: the control reads what is typed as if typed into it, over
+    ''' the cell's value (a time keeps its date); a list's cell is edited in a drop-down of its items,
+    ''' and its text picks no item, the item of that text, or the row a lookup finds by a typed code or name.
+    ''' </summary>
+    Public Class SLHostedCell
+        Inherits DataGridViewTextBoxCell
+
+        Private ReadOnly Property Control As SLIBoundControl
+            Get
+                Return CType(OwningColumn.Tag, SLIBoundControl)
+            End Get
+        End Property
+
+        Public Overrides ReadOnly Property EditType As Type
+            Get
+                If TypeOf Control Is SLIListControl Then Return GetType(SLListEditingControl)
+                Return MyBase.EditType
+            End Get
+        End Property
+
+        Public Overrides Sub InitializeEditingControl(ByVal rowIndex As Integer, ByVal initialFormattedValue As Object, ByVal dataGridViewCellStyle As DataGridViewCellStyle)
+            Dim lEditor As SLListEditingControl = TryCast(DataGridView.EditingControl, SLListEditingControl)
+            If lEditor Is Nothing Then
+                MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
+                Return
+            End If
+            lEditor.Items.Clear()
+            lEditor.Items.AddRange(CType(Control, SLIListControl).ItemTexts())
+            lEditor.ShowText(CStr(initialFormattedValue))
+        End Sub
+
+        Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As TypeConverter, ByVal valueTypeConverter As TypeConverter) As Object
+            Dim lControl As SLIBoundControl = Control
+            lControl.ShowValue(If(TypeOf lControl Is SLIListControl, Nothing, Value))
+            CType(lControl, Control).Text = CStr(formattedValue)
+            Return If(SLData.IsVoid(lControl.Value), CObj(DBNull.Value), lControl.Value)
+        End Function
+    End Class
+
+    ''' <summary>The editor of a hosted list's cell: the user picks an item or types a text that the list reads.</summary>
+    Public Class SLListEditingControl
+        Inherits ComboBox
+        Implements IDataGridViewEditingControl
+
+        Public Property EditingControlDataGridView As DataGridView Implements IDataGridViewEditingControl.EditingControlDataGridView
+        Public Property EditingControlRowIndex As Integer Implements IDataGridViewEditingControl.EditingControlRowIndex
+        Public Property EditingControlValueChanged As Boolean Implements IDataGridViewEditingControl.EditingControlValueChanged
+        Private gShowing As Boolean
+
+        Public Property EditingControlFormattedValue As Object Implements IDataGridViewEditingControl.EditingControlFormattedValue
+            Get
+                Return Text
+            End Get
+            Set(ByVal value As Object)
+                ShowText(CStr(value))
+            End Set
+        End Property
+
+        ''' <summary>Shows the cell's text without counting as the user's change.</summary>
+        Friend Sub ShowText(ByVal pText As String)
+            gShowing = True
+            Try
+                Text = pText
+            Finally
+                gShowing = False
+            End Try
+        End Sub
+
+        Public ReadOnly Property EditingPanelCursor As Cursor Implements IDataGridViewEditingControl.EditingPanelCursor
+            Get
+                Return Cursors.Default
+            End Get
+        End Property
+
+        Public ReadOnly Property RepositionEditingControlOnValueChange As Boolean Implements IDataGridViewEditingControl.RepositionEditingControlOnValueChange
+            Get
+                Return False
+            End Get
+        End Property
+
+        Public Function GetEditingControlFormattedValue(ByVal context As DataGridViewDataErrorContexts) As Object Implements IDataGridViewEditingControl.GetEditingControlFormattedValue
+            Return Text
+        End Function
+
+        Public Sub ApplyCellStyleToEditingControl(ByVal dataGridViewCellStyle As DataGridViewCellStyle) Implements IDataGridViewEditingControl.ApplyCellStyleToEditingControl
+            Font = dataGridViewCellStyle.Font
+        End Sub
+
+        Public Function EditingControlWantsInputKey(ByVal keyData As Keys, ByVal dataGridViewWantsInputKey As Boolean) As Boolean Implements IDataGridViewEditingControl.EditingControlWantsInputKey
+            Select Case keyData And Keys.KeyCode
+                Case Keys.Up, Keys.Down, Keys.Home, Keys.End, Keys.Left, Keys.Right
+                    Return True
+            End Select
+            Return Not dataGridViewWantsInputKey
+        End Function
+
+        Public Sub PrepareEditingControlForEdit(ByVal selectAll As Boolean) Implements IDataGridViewEditingControl.PrepareEditingControlForEdit
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            MyBase.OnTextChanged(e)
+            If gShowing OrElse EditingControlDataGridView Is Nothing Then Return
+            EditingControlValueChanged = True
+            EditingControlDataGridView.NotifyCurrentCellDirty(True)
         End Sub
     End Class
 
