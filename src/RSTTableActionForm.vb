@@ -166,13 +166,16 @@ Partial Public Class RSTTableActionForm
   End Function
 
   ''' <summary>
-  ''' Picks which counters run. Once the end time is set, both timers stop and the labels show fixed
-  ''' red spans. When a request-end time exists, TimerLabel covers start to request-end and MnLabel1
-  ''' covers request-end to end. Otherwise TimerLabel covers start to end.
+  ''' Picks which counters run and shows only the shown row's own counters. Once the end time is set,
+  ''' both timers stop and the labels show fixed red spans. When a request-end time exists, TimerLabel
+  ''' covers start to request-end and MnLabel1 covers request-end to end. Otherwise TimerLabel covers
+  ''' start to end.
   ''' </summary>
   Private Sub ManegeTimer()
     TimerLabel.ForeColor = Color.Green
     MnLabel1.ForeColor = Color.Green
+    TimerLabel.Visible = False
+    MnLabel1.Visible = False
     If Not SLData.IsVoid(EndTimeTimeBox.Value) Then
       Timer1.Stop()
       Timer2.Stop()
@@ -200,11 +203,11 @@ Partial Public Class RSTTableActionForm
         MnLabel1.Visible = True
         Timer2.Start()
       Else
-        ' Still open with no end requested: only Timer1 runs, counting from start in TimerLabel.
+        ' Still open with no end requested: only Timer1 runs, counting from start in TimerLabel,
+        ' which shows once the row has a start.
         Timer1.Start()
         Timer2.Stop()
-        TimerLabel.Visible = True
-        MnLabel1.Visible = False
+        TimerLabel.Visible = Not SLData.IsVoid(StartTimeTimeBox.Value)
       End If
     End If
   End Sub
@@ -252,14 +255,14 @@ Partial Public Class RSTTableActionForm
   ''' <summary>
   ''' The time box value is first replaced by the date, then its earlier text is put back, so the
   ''' typed time lands on the new date. The text must be read before the value is overwritten. An
-  ''' empty time becomes now, and clearing the date clears the time. The three handlers below follow
-  ''' the same rule.
+  ''' empty time becomes the current time of day on that date, and clearing the date clears the time.
+  ''' The three handlers below follow the same rule.
   ''' </summary>
   Private Sub RequestDateDateBox_ValueUpdated(ByVal sender As Object) Handles RequestDateDateBox.ValueUpdated
     Dim vTime As String = RequestTimeTimeBox.Text
     RequestTimeTimeBox.Value = RequestDateDateBox.Value
     RequestTimeTimeBox.Text = vTime
-    If SLData.IsVoid(RequestTimeTimeBox.Text) Then RequestTimeTimeBox.Value = DateTime.Now
+    If SLData.IsVoid(RequestTimeTimeBox.Text) Then RequestTimeTimeBox.Text = DateTime.Now.ToString("HH:mm")
     If SLData.IsVoid(RequestDateDateBox.Text) Then RequestTimeTimeBox.Value = ""
   End Sub
 
@@ -267,7 +270,7 @@ Partial Public Class RSTTableActionForm
     Dim vTime As String = StartTimeTimeBox.Text
     StartTimeTimeBox.Value = StartDateDateBox.Value
     StartTimeTimeBox.Text = vTime
-    If SLData.IsVoid(StartTimeTimeBox.Text) Then StartTimeTimeBox.Value = DateTime.Now
+    If SLData.IsVoid(StartTimeTimeBox.Text) Then StartTimeTimeBox.Text = DateTime.Now.ToString("HH:mm")
     If SLData.IsVoid(StartDateDateBox.Text) Then StartTimeTimeBox.Value = ""
   End Sub
 
@@ -275,7 +278,7 @@ Partial Public Class RSTTableActionForm
     Dim vTime As String = RequestEndTimeTimeBox.Text
     RequestEndTimeTimeBox.Value = RequestEndDateDateBox.Value
     RequestEndTimeTimeBox.Text = vTime
-    If SLData.IsVoid(RequestEndTimeTimeBox.Text) Then RequestEndTimeTimeBox.Value = DateTime.Now
+    If SLData.IsVoid(RequestEndTimeTimeBox.Text) Then RequestEndTimeTimeBox.Text = DateTime.Now.ToString("HH:mm")
     If SLData.IsVoid(RequestEndDateDateBox.Text) Then RequestEndTimeTimeBox.Value = ""
   End Sub
 
@@ -283,7 +286,7 @@ Partial Public Class RSTTableActionForm
     Dim vTime As String = EndTimeTimeBox.Text
     EndTimeTimeBox.Value = EndDateDateBox.Value
     EndTimeTimeBox.Text = vTime
-    If SLData.IsVoid(EndTimeTimeBox.Text) Then EndTimeTimeBox.Value = DateTime.Now
+    If SLData.IsVoid(EndTimeTimeBox.Text) Then EndTimeTimeBox.Text = DateTime.Now.ToString("HH:mm")
     If SLData.IsVoid(EndDateDateBox.Text) Then EndTimeTimeBox.Value = ""
   End Sub
 
@@ -353,6 +356,7 @@ Partial Public Class RSTTableActionForm
 
   Private Sub DataBinderPositionChangedEventHandler(ByVal sender As Object)
     ManegeTimer()
+    ChangeIconStatus()
   End Sub
 
   ''' <summary>

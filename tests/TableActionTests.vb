@@ -6,6 +6,14 @@ Public Class TableActionTests
         Return lID
     End Function
 
+    ''' <summary>Types the text into the box key by key, over what it held.</summary>
+    Private Shared Sub TypeInto(ByVal pBox As TextBox, ByVal pText As String)
+        pBox.Text = ""
+        For i As Integer = 1 To pText.Length
+            pBox.Text = pText.Substring(0, i)
+        Next
+    End Sub
+
     <Fact>
     Public Sub ActionIsRecordedEndedAndPrinted()
         Dim lIDs As Guid() = AddRestaurantSectionTable("AC1")
@@ -15,16 +23,17 @@ Public Class TableActionTests
                  lForm.Show()
                  Pump()
                  lForm.ComboBox1.Value = lType
-                 ' Each time is typed before its date, which then carries the typed time to that day.
-                 lForm.RequestTimeTimeBox.Text = "18:00"
-                 lForm.RequestDateDateBox.Text = "14/12/2026"
-                 lForm.StartTimeTimeBox.Text = "19:00"
-                 lForm.StartDateDateBox.Text = "14/12/2026"
+                 ' The request's date is typed before its time, the start's time before its date: each time lands on its date.
+                 TypeInto(lForm.RequestDateDateBox, "13/12/2026")
+                 TypeInto(lForm.RequestTimeTimeBox, "23:30")
+                 TypeInto(lForm.StartTimeTimeBox, "00:10")
+                 TypeInto(lForm.StartDateDateBox, "14/12/2026")
                  lForm.txtAddress.Text = "عشاء"
                  lForm.DataBinder.SaveButton.PerformClick()
                  Dim lRow As DataRow = Query("SELECT * FROM rstTableAction WHERE rstTable_ID = @p1", lIDs(2)).Rows(0)
                  Assert.Equal(lType, lRow("rsttableactiontype_id"))
-                 Assert.Equal(New DateTime(2026, 12, 14, 19, 0, 0), lRow("starttime"))
+                 Assert.Equal(New DateTime(2026, 12, 13, 23, 30, 0), lRow("requesttime"))
+                 Assert.Equal(New DateTime(2026, 12, 14, 0, 10, 0), lRow("starttime"))
                  Assert.Equal("عشاء", lRow("remarks"))
 
                  lForm.DataBinder.PrepareActionMenu()
@@ -89,9 +98,12 @@ Public Class TableActionTests
         OnUi(Sub()
                  Dim lForm As RSTTableActionForm = OpenAction(lTable, DBNull.Value, DBNull.Value, DBNull.Value)
                  Assert.Equal("rstTableActionIconPlaning", lForm.pbxIcon.HSImage.Tag)
+                 Assert.False(lForm.TimerLabel.Visible OrElse lForm.MnLabel1.Visible)
 
                  ' Open: Timer1 counts from the start.
                  lForm = OpenAction(lTable, DateTime.Now.Subtract(New TimeSpan(2, 5, 7)), DBNull.Value, DBNull.Value)
+                 Dim lOpen As Object = lForm.DataBinder.CurrentRowID
+                 Assert.True(lForm.TimerLabel.Visible)
                  Assert.Equal("rstTableActionIconTakenPlace", lForm.pbxIcon.HSImage.Tag)
                  Assert.True(lForm.Timer1.Enabled)
                  Assert.False(lForm.MnLabel1.Visible)
@@ -114,6 +126,16 @@ Public Class TableActionTests
                  Assert.Equal("01 | 02:03:04", lForm.MnLabel1.Text)
                  Assert.Equal(Color.Red, lForm.MnLabel1.ForeColor)
                  Assert.False(lForm.Timer1.Enabled OrElse lForm.Timer2.Enabled)
+
+                 ' Moving to the open row shows its icon and its own counter only; New shows none.
+                 lForm.DataBinder.NavigateTo(lOpen, SharedLibrary.SLDataBinder.RowNotFoundHandlingType.None)
+                 Assert.Equal("rstTableActionIconTakenPlace", lForm.pbxIcon.HSImage.Tag)
+                 Assert.True(lForm.TimerLabel.Visible)
+                 Assert.False(lForm.MnLabel1.Visible)
+                 Assert.True(lForm.Timer1.Enabled)
+                 lForm.DataBinder.NewButton.PerformClick()
+                 Assert.Equal("rstTableActionIconPlaning", lForm.pbxIcon.HSImage.Tag)
+                 Assert.False(lForm.TimerLabel.Visible OrElse lForm.MnLabel1.Visible)
              End Sub)
     End Sub
 
@@ -126,6 +148,9 @@ Public Class TableActionTests
                  lMenu.MenuItems("EntityReferenceCopyMenuItem").PerformClick()
                  Assert.Contains(lForm.DataBinder.CurrentRowID.ToString(), Clipboard.GetText())
 
+                 ' The parent item shows on every opening of the menu.
+                 lMenu = lForm.DataBinder.PrepareActionMenu()
+                 Assert.True(lMenu.MenuItems("ParentMenuItem").Visible)
                  lMenu.MenuItems("ParentMenuItem").PerformClick()
                  Pump()
                  Assert.Equal(lForm.ComboBox1.Value, OpenForm(Of RSTTableActionTypeForm)().MasterDataBinder.CurrentRowID)

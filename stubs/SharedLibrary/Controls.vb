@@ -105,6 +105,8 @@ Namespace SharedLibrary
         Public Property TimeFormat As FormatEnum
         Private gValue As Object
         Private gSettingText As Boolean
+        ''' <summary>The date a typed time lands on: the date of the last value given, kept while the text is retyped.</summary>
+        Private gDay As DateTime?
 
         Public Overrides Property Value As Object
             Get
@@ -119,6 +121,7 @@ Namespace SharedLibrary
                     Dim lDate As DateTime
                     gValue = If(DateTime.TryParse(value.ToString(), lDate), CObj(lDate), Nothing)
                 End If
+                gDay = If(TypeOf gValue Is DateTime, CDate(gValue).Date, New DateTime?())
                 gSettingText = True
                 Try
                     Text = DisplayText(gValue)
@@ -133,13 +136,12 @@ Namespace SharedLibrary
             Return CDate(pValue).ToString("HH:mm")
         End Function
 
-        ''' <summary>A typed time keeps the date of the value, or today's.</summary>
+        ''' <summary>A typed time lands on the date of the value, or today's.</summary>
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             If Not gSettingText Then
                 Dim lTime As DateTime
                 If DateTime.TryParseExact(Text.Trim(), New String() {"H:mm", "HH:mm", "H:mm:ss", "HH:mm:ss"}, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, lTime) Then
-                    Dim lDay As DateTime = If(TypeOf gValue Is DateTime, CDate(gValue).Date, DateTime.Today)
-                    gValue = lDay.Add(lTime.TimeOfDay)
+                    gValue = gDay.GetValueOrDefault(DateTime.Today).Add(lTime.TimeOfDay)
                 Else
                     gValue = Nothing
                 End If

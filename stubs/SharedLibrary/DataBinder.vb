@@ -352,7 +352,7 @@ Namespace SharedLibrary
         Private Shared Function Json(ByVal pValue As Object) As String
             If pValue Is Nothing OrElse IsDBNull(pValue) Then Return "null"
             If TypeOf pValue Is Boolean Then Return If(CBool(pValue), "true", "false")
-            If TypeOf pValue Is DateTime Then Return """" & CDate(pValue).ToString("yyyy-MM-ddTHH:mm:ss") & """"
+            If TypeOf pValue Is DateTime Then Return """" & CDate(pValue).ToString("yyyy-MM-ddTHH:mm:ss", Globalization.CultureInfo.InvariantCulture) & """"
             If TypeOf pValue Is String OrElse TypeOf pValue Is Guid Then Return """" & pValue.ToString().Replace("\", "\\").Replace("""", "\""") & """"
             Return Convert.ToString(pValue, Globalization.CultureInfo.InvariantCulture)
         End Function
@@ -400,11 +400,14 @@ Namespace SharedLibrary
             If ActionMenu Is Nothing Then ActionMenu = New ContextMenu
             Dim e As New SLContextMenu.MenuRequestedEventArgs With {.Menu = ActionMenu}
             RaiseEvent ActionMenuRequested(Me, e)
-            If ShowParentMenu AndAlso Not ActionMenu.MenuItems.ContainsKey("ParentMenuItem") Then
+            If Not ShowParentMenu Then Return ActionMenu
+            If Not ActionMenu.MenuItems.ContainsKey("ParentMenuItem") Then
                 Dim lItem As New MenuItem(If(ParentMenuAlternativeCaption Is Nothing, "...", ParentMenuAlternativeCaption.ToString())) With {.Name = "ParentMenuItem"}
                 AddHandler lItem.Click, Sub() RaiseEvent ShowParentMenuItemClicked(Me)
                 ActionMenu.MenuItems.Add(0, lItem)
             End If
+            ' The form's handler may have hidden every item; the parent item shows on each opening.
+            ActionMenu.MenuItems("ParentMenuItem").Visible = True
             Return ActionMenu
         End Function
 #End Region
