@@ -468,6 +468,7 @@ Partial Public Class RSTRestaurantTreeForm
             ElseIf TypeOf lSelectedNode Is RSTRestaurantTreeForm.RestaurantTreeNode Then
                 btnProperties.Enabled = True
                 mnuProperties.Visible = True
+                mnuProperties.Enabled = True
 
 
                 Dim lNode As RSTRestaurantTreeForm.RestaurantTreeNode
@@ -522,7 +523,7 @@ Partial Public Class RSTRestaurantTreeForm
 
 
         ' A new restaurant always opens blank. The selected node is not passed on.
-        lForm = New RSTRestaurantForm
+        lForm = New RSTRestaurantForm(RSTCommon.ActionType.CreateNew, Guid.Empty)
         lForm.MdiParent = SLApplication.MainForm
         lForm.Show()
 

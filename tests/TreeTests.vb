@@ -68,6 +68,14 @@ Public Class TreeTests
                  Dim lTree = OpenTree()
                  Assert.True(lTree.mnuNew.Visible)
                  Assert.False(lTree.mnuProperties.Visible)
+                 ' Add restaurant opens a new row, which saves as a new restaurant.
+                 lTree.mnuNew.PerformClick()
+                 Dim lRestaurant = OpenForm(Of RSTRestaurantForm)()
+                 lRestaurant.txtCodeTextBox.Text = "MN2"
+                 lRestaurant.txtNameTextBox.Text = "مطعم جديد"
+                 lRestaurant.MasterDataBinder.SaveButton.PerformClick()
+                 Assert.Equal(2, Query("SELECT * FROM rstRestaurant WHERE Code IN ('MN1', 'MN2')").Rows.Count)
+                 lRestaurant.Close()
                  lTree.Locate(lIDs(0))
                  Assert.True(lTree.mnuNewSection.Visible)
                  Assert.True(lTree.mnuProperties.Visible)
@@ -86,6 +94,19 @@ Public Class TreeTests
                  lTree.Locate(lIDs(0))
                  lTree.btnProperties.PerformClick()
                  Assert.Equal("MN1", OpenForm(Of RSTRestaurantForm)().txtCodeTextBox.Text)
+
+                 ' The node menu's Properties opens the section's and the table's cards (the table's with its section).
+                 lSection.Close()
+                 lTable.Close()
+                 lTree.Locate(lIDs(1))
+                 Assert.True(lTree.mnuProperties.Enabled)
+                 lTree.mnuProperties.PerformClick()
+                 Assert.Equal("MN1S", OpenForm(Of RSTSectionForm)().CodeTextBox.Text)
+                 lTree.Locate(lIDs(2))
+                 Assert.True(lTree.mnuProperties.Enabled)
+                 lTree.mnuProperties.PerformClick()
+                 Assert.Equal("MN1T", OpenForm(Of RSTTableForm)().CodeTextBox.Text)
+                 Assert.Equal(lIDs(1), OpenForm(Of RSTTableForm)().RstSectionsAccordingRestaurantComboBox1.Value)
                  CloseAll()
              End Sub)
     End Sub
