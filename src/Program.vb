@@ -14,7 +14,7 @@ Public Module Program
 
     ''' <summary>The main window, with the menu shown inside it.</summary>
     Public Function CreateMainWindow() As Form
-        Dim lMainForm As New Form With {.IsMdiContainer = True, .Text = "ZendeRio", .Size = New Size(1024, 768)}
+        Dim lMainForm As New Form With {.IsMdiContainer = True, .Text = "ZendeRio", .Size = New Size(1024, 768), .WindowState = FormWindowState.Maximized}
         SharedLibrary.SLApplication.MainForm = lMainForm
         Dim lMenu As New MnuForm With {.MdiParent = lMainForm}
         lMenu.Show()

@@ -15,8 +15,9 @@ Public Class ListTests
                  Dim lSections = lForm.RstSectionsAccordingRestaurantComboBox1.Items.OfType(Of SharedLibrary.SLListBoxBase.ValueItem)().ToList()
                  Assert.Equal(1, lSections.Count)
                  Assert.Equal(lSecond(1), lSections(0).Value)
-                 lForm.RstRestaurantLookup1.Value = Nothing
-                 lForm.RstRestaurantLookup1.ShowValue(Nothing)
+                 ' Clearing the lookup's text empties its value, and the sections all show again.
+                 lForm.RstRestaurantLookup1.Text = ""
+                 Assert.Null(lForm.RstRestaurantLookup1.Value)
                  Assert.Equal(lAll, lForm.RstSectionsAccordingRestaurantComboBox1.Items.Count)
                  lForm.Close()
              End Sub)
@@ -39,27 +40,44 @@ Public Class ListTests
              End Sub)
     End Sub
 
+    ''' <summary>Chooses "New..." (the list's last item); the card it opens is filled by pFill, saved and closed.</summary>
+    Private Shared Sub ChooseNewItem(ByVal pList As ComboBox, ByVal pCardName As String, ByVal pFill As Action(Of Form))
+        AnswerDialog(pCardName, Sub(f)
+                                    pFill(f)
+                                    CType(f, SharedLibrary.SLITypeEditForm).MasterDataBinder.SaveButton.PerformClick()
+                                    f.Close()
+                                End Sub, Sub() pList.SelectedIndex = pList.Items.Count - 1)
+    End Sub
+
     <Fact>
     Public Sub NewItemOnALookupSavesAndSelectsIt()
         OnUi(Sub()
                  Dim lForm As New RSTSectionForm
                  lForm.Show()
                  Pump()
-                 Dim lTimer As New System.Windows.Forms.Timer With {.Interval = 100}
-                 AddHandler lTimer.Tick, Sub()
-                                             Dim lCard = OpenForm(Of RSTRestaurantForm)()
-                                             If lCard Is Nothing OrElse Not lCard.Visible Then Return
-                                             lTimer.Stop()
-                                             lCard.txtCodeTextBox.Text = "NEW1"
-                                             SharedLibrary.SLForm.FindAll(Of SharedLibrary.SLDataBinder)(lCard).First().SaveButton.PerformClick()
-                                             lCard.Close()
-                                         End Sub
-                 lTimer.Start()
                  lForm.RstRestaurantLookup1.Text = "مطعم جديد"
-                 lForm.RstRestaurantLookup1.SelectedIndex = lForm.RstRestaurantLookup1.Items.Count - 1
+                 ChooseNewItem(lForm.RstRestaurantLookup1, "RSTRestaurantForm", Sub(f) CType(f, RSTRestaurantForm).txtCodeTextBox.Text = "NEW1")
                  Dim lRow As DataRow = Query("SELECT ID, NameA FROM rstRestaurant WHERE Code = 'NEW1'").Rows(0)
                  Assert.Equal("مطعم جديد", lRow("namea"))
                  Assert.Equal(lRow("id"), lForm.RstRestaurantLookup1.Value)
+                 lForm.Close()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewItemOnAComboSavesAndSelectsIt()
+        OnUi(Sub()
+                 Dim lForm As New RSTTableActionForm
+                 lForm.Show()
+                 Pump()
+                 ChooseNewItem(lForm.ComboBox1, "RSTTableActionTypeForm", Sub(f)
+                                                                           Dim lCard = CType(f, RSTTableActionTypeForm)
+                                                                           lCard.CodeTextBox.Text = "902"
+                                                                           lCard.NameATextBox.Text = "طلب"
+                                                                           lCard.ActionCatComboBox.Value = 1
+                                                                       End Sub)
+                 Dim lID As Object = Query("SELECT ID FROM rstTableActionType WHERE Code = '902'").Rows(0)(0)
+                 Assert.Equal(lID, lForm.ComboBox1.Value)
                  lForm.Close()
              End Sub)
     End Sub

@@ -114,7 +114,7 @@ Public Class RecordCardTests
                  lForm.CodeTextBox.Text = "77"
                  lForm.ActionCatComboBox.Value = 1
                  Dim lMessage As String = AnswerMessage(DialogResult.OK, Sub() lBinder.SaveButton.PerformClick())
-                 Assert.NotEqual("", lMessage)
+                 Assert.Equal("الرجاء إدخال الاسم", lMessage)
                  Assert.Equal(0, Query("SELECT * FROM rstTableActionType WHERE Code = '77'").Rows.Count)
 
                  lForm.NameATextBox.Text = "حجز"

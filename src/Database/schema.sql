@@ -50,7 +50,7 @@ CREATE VIEW vrrstTable AS
     FROM rstTable T LEFT JOIN rstSection S ON S.ID = T.rstSection_ID;
 -- The lookup of all tables shows its 2nd, 5th and 8th columns: restaurant, section, table.
 CREATE VIEW vrstTableInfo AS
-    SELECT T.ID AS rstTable_ID, R.NameA AS rstrNameAE, R.ID AS rstrID, S.ID AS rstsID, S.NameA AS rstsNameAE,
+    SELECT T.ID AS rstTable_ID, coalesce(R.NameA, R.NameE) AS rstrNameAE, R.ID AS rstrID, S.ID AS rstsID, coalesce(S.NameA, S.NameE) AS rstsNameAE,
            R.Code AS rstrCode, S.Code AS rstsCode, T.Code AS rsttCode
     FROM rstTable T LEFT JOIN rstSection S ON S.ID = T.rstSection_ID LEFT JOIN rstRestaurant R ON R.ID = S.rstRestaurant_ID;
 CREATE VIEW vrrstTableActionType AS
@@ -128,8 +128,8 @@ RETURNS TABLE (ID uuid, Level int) AS $$
     SELECT P.ID, (SELECT max(Depth) FROM Path) - P.Depth + 1 FROM Path P ORDER BY P.Depth DESC;
 $$ LANGUAGE sql STABLE;
 
--- Saves a table action handed over as one JSON row: its ID, whether it is new, and the
--- columns the card writes (by their names in rstTableAction).
+-- Saves a table action handed over as one JSON row: its ID and the columns the card writes
+-- (by their names in rstTableAction).
 CREATE FUNCTION spRSTTableActionSave(pRow json) RETURNS TABLE (ID uuid) AS $$
     INSERT INTO rstTableAction AS A (ID, rstTable_ID, rstTableActionType_ID, AgentAcc_ID, Mr,
         RequestDate, RequestTime, RequestRemarks, StartDate, StartTime, ActionDuration, StartRemarks,

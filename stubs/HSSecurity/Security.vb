@@ -1,5 +1,5 @@
 ' Stand-in for the maker's HSSecurity, a sign-in service: one signed-in user who holds every
-' permission. The verifiers keep their permission lists and SetOwnerState applies them.
+' permission. The verifiers keep their permission lists; SetOwnerState has nothing to refuse.
 Namespace HSSecurity
 
     Public Class SeTypes
@@ -31,19 +31,11 @@ Namespace HSSecurity
             End Sub
         End Class
 
-        Public Owner As Object
         Public ReadOnly Property Permissions As New List(Of PermissionListItem)
         Public Property PermissionsRelation As SeTypes.SeLogicalOperator
 
-        ''' <summary>The signed-in user holds every permission.</summary>
-        Public Shared Function HasPermission(ByVal pItem As PermissionListItem) As Boolean
-            Return True
-        End Function
-
-        ''' <summary>Disables the owner when the user lacks the listed permissions.</summary>
+        ''' <summary>The signed-in user holds every permission, so the owner's state stays as it is.</summary>
         Public Sub SetOwnerState()
-            Dim lAllowed As Boolean = Permissions.TrueForAll(AddressOf HasPermission)
-            If Not lAllowed Then CallByName(Owner, "Enabled", CallType.Let, False)
         End Sub
     End Class
 

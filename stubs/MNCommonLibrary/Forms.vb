@@ -253,10 +253,6 @@ Namespace MNCommonLibrary
         Public ReadOnly Property PermissionsVerifier As New SePermissionsVerifier
         Public ReadOnly Property VisualStyle As New SLVisualStyle
 
-        Public Sub New()
-            PermissionsVerifier.Owner = Me
-        End Sub
-
         Public Property Caption As DualStrings
             Get
                 Return gCaption
@@ -304,10 +300,6 @@ Namespace MNCommonLibrary
         Private gCaption As DualStrings
         Public ReadOnly Property PermissionsVerifier As New SePermissionsVerifier
         Public Property HSImage As Image
-
-        Public Sub New()
-            PermissionsVerifier.Owner = Me
-        End Sub
 
         Public Property Caption As DualStrings
             Get

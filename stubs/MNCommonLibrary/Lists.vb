@@ -411,12 +411,15 @@ Namespace MNCommonLibrary
 
         Private gTypedText As String = ""
 
-        ''' <summary>A typed code or name that a row holds in a shown column picks that row.</summary>
+        ''' <summary>A typed code or name that a row holds in a shown column picks that row; cleared text picks none.</summary>
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
             If gShowing OrElse gRows Is Nothing OrElse SelectedItem IsNot Nothing AndAlso SelectedItem.ToString() = Text Then Return
             gTypedText = Text.Trim()
-            If gTypedText.Length = 0 Then Return
+            If gTypedText.Length = 0 Then
+                SelectedIndex = -1
+                Return
+            End If
             For i As Integer = 0 To Items.Count - 1
                 Dim lItem As RowItem = TryCast(Items(i), RowItem)
                 If lItem Is Nothing Then Continue For

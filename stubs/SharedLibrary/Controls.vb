@@ -86,10 +86,6 @@ Namespace SharedLibrary
         Public Sub SetErrorText(ByVal pText As String)
             gErrors.SetError(Me, pText)
         End Sub
-
-        Public Function GetErrorText() As String
-            Return gErrors.GetError(Me)
-        End Function
     End Class
 
     ''' <summary>A time box: Value is a DateTime, Text is its time (HH:mm).</summary>
@@ -158,9 +154,10 @@ Namespace SharedLibrary
         End Enum
         Public Property ColorBrightness As Brightness
 
-        ''' <summary>The list holds the named colours.</summary>
+        ''' <summary>The list holds the named colours, each shown by its name.</summary>
         Public Sub New()
             DropDownStyle = ComboBoxStyle.DropDownList
+            DisplayMember = "Name"
             For Each lKnown As KnownColor In [Enum].GetValues(GetType(KnownColor))
                 If Not Color.FromKnownColor(lKnown).IsSystemColor AndAlso lKnown <> KnownColor.Transparent Then Items.Add(Color.FromKnownColor(lKnown))
             Next

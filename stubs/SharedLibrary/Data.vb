@@ -7,9 +7,6 @@ Imports Npgsql
 Namespace SharedLibrary
 
     Public Class ResultInfo
-        Public Success As Boolean = True
-        Public Message As String
-        Public RowsAffected As Integer
     End Class
 
     Friend Module SLDb
@@ -102,7 +99,7 @@ Namespace SharedLibrary
 
     Public Class SLSqlServer
         ''' <summary>The connection to the database; Sub Main sets it from the application's settings.</summary>
-        Public Shared ConnectionString As String = "Host=localhost;Database=zenderio;Username=zenderio;Password=zenderio"
+        Public Shared ConnectionString As String
 
         Public Class StoredProcedureResult
             Public DataSet As DataSet
@@ -130,7 +127,8 @@ Namespace SharedLibrary
 
     Public Class SLDML
         Public Shared Function RunEx(ByVal pSql As String) As ResultInfo
-            Return New ResultInfo With {.RowsAffected = SLDb.Execute(pSql)}
+            SLDb.Execute(pSql)
+            Return New ResultInfo
         End Function
     End Class
 
@@ -164,13 +162,13 @@ Namespace SharedLibrary
 
         Public Delegate Function CommitCall() As ResultInfo
 
-        ''' <summary>Runs the call; a failure is shown to the user and given back as an unsuccessful result.</summary>
+        ''' <summary>Runs the call; a failure is shown to the user.</summary>
         Public Shared Function HandleDatabaseSideCommit(ByVal pCall As CommitCall) As ResultInfo
             Try
                 Return pCall()
             Catch ex As Exception
                 SLCommon.SLMsgBox(New DualStrings(ex.Message, ex.Message), MsgBoxStyle.Critical)
-                Return New ResultInfo With {.Success = False, .Message = ex.Message}
+                Return New ResultInfo
             End Try
         End Function
     End Class

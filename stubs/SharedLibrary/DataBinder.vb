@@ -92,12 +92,6 @@ Namespace SharedLibrary
         End Sub
 
 #Region "Loading and moving"
-        Public ReadOnly Property IsLoaded As Boolean
-            Get
-                Return gTable IsNot Nothing
-            End Get
-        End Property
-
         Public Sub EnsureLoaded()
             If gTable Is Nothing Then LoadTable(Nothing)
         End Sub
@@ -328,7 +322,7 @@ Namespace SharedLibrary
                 lArguments.Add(ToColumnType(lPair.Value, lTypes.Columns(lPair.Key).DataType))
             Next
             If Not String.IsNullOrEmpty(pProcedure) Then
-                Dim lJson As New System.Text.StringBuilder("{""id"":" & Json(pID) & ",""isnew"":" & Json(pIsNew))
+                Dim lJson As New System.Text.StringBuilder("{""id"":" & Json(pID))
                 For i As Integer = 0 To lColumns.Count - 1
                     lJson.Append(",""" & lColumns(i).ToLowerInvariant() & """:" & Json(lArguments(i)))
                 Next
