@@ -345,7 +345,6 @@ Namespace SharedLibrary
 
         Private Shared Function Json(ByVal pValue As Object) As String
             If pValue Is Nothing OrElse IsDBNull(pValue) Then Return "null"
-            If TypeOf pValue Is Boolean Then Return If(CBool(pValue), "true", "false")
             If TypeOf pValue Is DateTime Then Return """" & CDate(pValue).ToString("yyyy-MM-ddTHH:mm:ss", Globalization.CultureInfo.InvariantCulture) & """"
             If TypeOf pValue Is String OrElse TypeOf pValue Is Guid Then Return """" & pValue.ToString().Replace("\", "\\").Replace("""", "\""") & """"
             Return Convert.ToString(pValue, Globalization.CultureInfo.InvariantCulture)
