@@ -193,13 +193,15 @@ Partial Public Class RSTTableActionForm
         End If
       End If
     Else
-      ' Still open with an end requested: TimerLabel freezes at start to request-end, and Timer2
-      ' counts live from request-end in MnLabel1.
+      ' Still open with an end requested: TimerLabel freezes at start to request-end where the row
+      ' has a start, and Timer2 counts live from request-end in MnLabel1.
       If Not SLData.IsVoid(RequestEndTimeTimeBox.Value) Then
-        TimerLabel.Visible = True
         Timer1.Stop()
-        TimerLabel.Text = SetTimer(RequestEndTimeTimeBox.Value, StartTimeTimeBox.Value)
-        TimerLabel.ForeColor = Color.Red
+        If Not SLData.IsVoid(StartTimeTimeBox.Value) Then
+          TimerLabel.Visible = True
+          TimerLabel.Text = SetTimer(RequestEndTimeTimeBox.Value, StartTimeTimeBox.Value)
+          TimerLabel.ForeColor = Color.Red
+        End If
         MnLabel1.Visible = True
         Timer2.Start()
       Else
@@ -349,6 +351,7 @@ Partial Public Class RSTTableActionForm
         RemoveHandler .ActionMenuRequested, AddressOf DataBinderActionMenuRequestedEventHandler
         RemoveHandler .Committing, AddressOf DataBinderCommittingEventHandler
         RemoveHandler .ShowParentMenuItemClicked, AddressOf DataBinderShowParentMenuItemEventHandler
+        RemoveHandler .AddingNewRow, AddressOf DataBinderAddingNewRowEventHandler
         RemoveHandler .PositionChanged, AddressOf DataBinderPositionChangedEventHandler
       End If
     End With

@@ -119,6 +119,12 @@ Public Class TableActionTests
                  Assert.False(lForm.Timer1.Enabled)
                  Assert.True(lForm.Timer2.Enabled)
 
+                 ' End requested with no start: no start to request-end span is shown.
+                 lForm = OpenAction(lTable, DBNull.Value, lRequestEnd, DBNull.Value)
+                 Assert.Equal("rstTableActionPleaseEnd", lForm.pbxIcon.HSImage.Tag)
+                 Assert.False(lForm.TimerLabel.Visible)
+                 Assert.True(lForm.MnLabel1.Visible AndAlso lForm.Timer2.Enabled)
+
                  ' Finished: both spans are fixed and red.
                  lForm = OpenAction(lTable, lStart, lRequestEnd, lRequestEnd.Add(New TimeSpan(1, 2, 3, 4)))
                  Assert.Equal("rstTableActionIconFinished", lForm.pbxIcon.HSImage.Tag)
