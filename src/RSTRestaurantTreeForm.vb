@@ -466,6 +466,8 @@ Partial Public Class RSTRestaurantTreeForm
                 mnuActionTable.Enabled = False
 
             ElseIf TypeOf lSelectedNode Is RSTRestaurantTreeForm.RestaurantTreeNode Then
+                btnDelete.PermissionsVerifier.Permissions.Add(gEmployeeDeletePermissionItem)
+                btnProperties.PermissionsVerifier.Permissions.Add(gEmployeeViewPermissionItem)
                 btnProperties.Enabled = True
                 mnuProperties.Visible = True
                 mnuProperties.Enabled = True
