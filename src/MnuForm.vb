@@ -43,6 +43,7 @@ Public Class MnuForm
     Private Sub ShowForm(ByVal pForm As Form)
         If Form.ActiveForm IsNot Nothing AndAlso Form.ActiveForm.Modal Then
             pForm.ShowDialog()
+            pForm.Dispose()
         Else
             pForm.MdiParent = MdiParent
             pForm.Show()

@@ -72,7 +72,7 @@ Partial Class RSTSectionForm
         Me.SectionDataBinder.Name = "SectionDataBinder"
         Me.SectionDataBinder.ParentMenuAlternativeCaption = New SharedLibrary.DualStrings(Nothing, Nothing)
         Me.SectionDataBinder.ParentMenuItemPermission = ""
-        Me.SectionDataBinder.QueryStatment = "Select * from vrrstSection order by rstsCode,len(rstsCode)"
+        Me.SectionDataBinder.QueryStatment = "Select * from vrrstSection order by len(rstsCode),rstsCode"
         Me.SectionDataBinder.ShowActionButton = True
         Me.SectionDataBinder.Size = New System.Drawing.Size(480, 26)
         Me.SectionDataBinder.TimeStampColumnName = New SharedLibrary.DualColumns(Nothing, Nothing)
