@@ -48,9 +48,9 @@ Partial Public Class RSTTableActionForm
   Friend WithEvents AgentAccLookupBox As MNAccounting.ACAccountLookupBox
   Friend WithEvents mnuEndAction As MNCommonLibrary.MNMenuItem
   Friend WithEvents mnuEndActionSep As MNCommonLibrary.MNMenuItem
-  Friend WithEvents txtAddress As MNCommonLibrary.MNTextBox
+  Friend WithEvents txtRemarks As MNCommonLibrary.MNTextBox
   Friend WithEvents ExtraTableDataGrid As MNCommonLibrary.MNDataGrid
-  Friend WithEvents lblAddress As MNCommonLibrary.MNControlLabel
+  Friend WithEvents lblRemarks As MNCommonLibrary.MNControlLabel
   Friend WithEvents ExtraTablesLookup As ZendeRio.RSTAllTablesLookup
   Friend WithEvents ExtraStartDateBox As MNCommonLibrary.MNDateBox
   Friend WithEvents ExtraEndDateBox As MNCommonLibrary.MNDateBox
@@ -97,8 +97,8 @@ Partial Public Class RSTTableActionForm
     Me.lblTimeEnd = New MNCommonLibrary.MNControlLabel
     Me.ActionDurationBox = New MNCommonLibrary.MNTimeBox
     Me.MnControlLabel2 = New MNCommonLibrary.MNControlLabel
-    Me.txtAddress = New MNCommonLibrary.MNTextBox
-    Me.lblAddress = New MNCommonLibrary.MNControlLabel
+    Me.txtRemarks = New MNCommonLibrary.MNTextBox
+    Me.lblRemarks = New MNCommonLibrary.MNControlLabel
     Me.GroupBox2 = New MNCommonLibrary.MNGroupBox
     Me.MnControlLabel13 = New MNCommonLibrary.MNControlLabel
     Me.RequestRemarkTextBox = New MNCommonLibrary.MNTextBox
@@ -306,28 +306,28 @@ Partial Public Class RSTTableActionForm
     Me.MnControlLabel2.Size = New System.Drawing.Size(48, 14)
     Me.MnControlLabel2.TabIndex = 4
     '
-    'txtAddress
+    'txtRemarks
     '
-    Me.txtAddress.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-    Me.txtAddress.Binding.DataBinder = Me.gDataBinder
-    Me.txtAddress.Binding.ReadColumnName = "TARemarks"
-    Me.txtAddress.Binding.WriteColumnName = "Remarks"
-    Me.txtAddress.Location = New System.Drawing.Point(312, 336)
-    Me.txtAddress.Multiline = True
-    Me.txtAddress.Name = "txtAddress"
-    Me.txtAddress.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-    Me.txtAddress.Size = New System.Drawing.Size(496, 56)
-    Me.txtAddress.TabIndex = 15
+    Me.txtRemarks.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+    Me.txtRemarks.Binding.DataBinder = Me.gDataBinder
+    Me.txtRemarks.Binding.ReadColumnName = "TARemarks"
+    Me.txtRemarks.Binding.WriteColumnName = "Remarks"
+    Me.txtRemarks.Location = New System.Drawing.Point(312, 336)
+    Me.txtRemarks.Multiline = True
+    Me.txtRemarks.Name = "txtRemarks"
+    Me.txtRemarks.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+    Me.txtRemarks.Size = New System.Drawing.Size(496, 56)
+    Me.txtRemarks.TabIndex = 15
     '
-    'lblAddress
+    'lblRemarks
     '
-    Me.lblAddress.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-    Me.lblAddress.Caption = New SharedLibrary.DualStrings("ملاحظات:", "Remarks:")
-    Me.lblAddress.Control = Me.txtAddress
-    Me.lblAddress.Location = New System.Drawing.Point(808, 336)
-    Me.lblAddress.Name = "lblAddress"
-    Me.lblAddress.Size = New System.Drawing.Size(56, 16)
-    Me.lblAddress.TabIndex = 14
+    Me.lblRemarks.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+    Me.lblRemarks.Caption = New SharedLibrary.DualStrings("ملاحظات:", "Remarks:")
+    Me.lblRemarks.Control = Me.txtRemarks
+    Me.lblRemarks.Location = New System.Drawing.Point(808, 336)
+    Me.lblRemarks.Name = "lblRemarks"
+    Me.lblRemarks.Size = New System.Drawing.Size(56, 16)
+    Me.lblRemarks.TabIndex = 14
     '
     'GroupBox2
     '
@@ -819,12 +819,12 @@ Partial Public Class RSTTableActionForm
     Me.Controls.Add(Me.MnGroupBox2)
     Me.Controls.Add(Me.MnGroupBox1)
     Me.Controls.Add(Me.GroupBox2)
-    Me.Controls.Add(Me.txtAddress)
+    Me.Controls.Add(Me.txtRemarks)
     Me.Controls.Add(Me.TableLookup)
     Me.Controls.Add(Me.CodeTextBox)
     Me.Controls.Add(Me.lblMr)
     Me.Controls.Add(Me.MnControlLabel3)
-    Me.Controls.Add(Me.lblAddress)
+    Me.Controls.Add(Me.lblRemarks)
     Me.Controls.Add(Me.Label1)
     Me.Controls.Add(Me.CodeControlLabel)
     Me.Controls.Add(Me.MnGroupBox4)
@@ -842,12 +842,12 @@ Partial Public Class RSTTableActionForm
     Me.Controls.SetChildIndex(Me.gDataBinder, 0)
     Me.Controls.SetChildIndex(Me.CodeControlLabel, 0)
     Me.Controls.SetChildIndex(Me.Label1, 0)
-    Me.Controls.SetChildIndex(Me.lblAddress, 0)
+    Me.Controls.SetChildIndex(Me.lblRemarks, 0)
     Me.Controls.SetChildIndex(Me.MnControlLabel3, 0)
     Me.Controls.SetChildIndex(Me.lblMr, 0)
     Me.Controls.SetChildIndex(Me.CodeTextBox, 0)
     Me.Controls.SetChildIndex(Me.TableLookup, 0)
-    Me.Controls.SetChildIndex(Me.txtAddress, 0)
+    Me.Controls.SetChildIndex(Me.txtRemarks, 0)
     Me.Controls.SetChildIndex(Me.GroupBox2, 0)
     Me.Controls.SetChildIndex(Me.MnGroupBox1, 0)
     Me.Controls.SetChildIndex(Me.MnGroupBox2, 0)

@@ -10,7 +10,7 @@ Partial Public Class RSTTableActionProccessForm
     Friend WithEvents cmActions As MNCommonLibrary.MNContextMenu
     Friend WithEvents Label1 As MNCommonLibrary.MNControlLabel
     Friend WithEvents lblSeLevels As MNCommonLibrary.MNControlLabel
-    Friend WithEvents pbxCourseSeLevel As MNCommonLibrary.MNDataGridPictureBox
+    Friend WithEvents pbxSeLevel As MNCommonLibrary.MNDataGridPictureBox
     Friend WithEvents lblTimeEnd As MNCommonLibrary.MNControlLabel
     Friend WithEvents lblTimeStart As MNCommonLibrary.MNControlLabel
     Friend WithEvents btnView As MNCommonLibrary.MNButton
@@ -30,10 +30,10 @@ Partial Public Class RSTTableActionProccessForm
     Friend WithEvents ColorComboBox As MNCommonLibrary.MNColorComboBox
     Friend WithEvents FromActionDateDateBox As MNCommonLibrary.MNDateBox
     Friend WithEvents FromActionTimeTimeBox As MNCommonLibrary.MNTimeBox
-    Friend WithEvents txtAddress As MNCommonLibrary.MNTextBox
+    Friend WithEvents txtRemarks As MNCommonLibrary.MNTextBox
     Friend WithEvents FromDurationTimeBox As MNCommonLibrary.MNTimeBox
     Friend WithEvents GroupBox1 As MNCommonLibrary.MNGroupBox
-    Friend WithEvents lblAddress As MNCommonLibrary.MNControlLabel
+    Friend WithEvents lblRemarks As MNCommonLibrary.MNControlLabel
     Friend WithEvents FromCodeTextBox As MNCommonLibrary.MNTextBox
     Friend WithEvents ToActionDateDateBox As MNCommonLibrary.MNDateBox
     Friend WithEvents ToCodeTextBox As MNCommonLibrary.MNTextBox

@@ -8,7 +8,7 @@ Partial Public Class RSTTableActionProccessForm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.pbxCourseSeLevel = New MNCommonLibrary.MNDataGridPictureBox()
+        Me.pbxSeLevel = New MNCommonLibrary.MNDataGridPictureBox()
         Me.MnDataGrid1 = New MNCommonLibrary.MNDataGrid()
         Me.cmActions = New MNCommonLibrary.MNContextMenu(Me.components)
         Me.mnuOpenAction = New MNCommonLibrary.MNMenuItem()
@@ -49,8 +49,8 @@ Partial Public Class RSTTableActionProccessForm
         Me.lblSeLevels = New MNCommonLibrary.MNControlLabel()
         Me.GroupBox1 = New MNCommonLibrary.MNGroupBox()
         Me.GroupBox4 = New MNCommonLibrary.MNGroupBox()
-        Me.txtAddress = New MNCommonLibrary.MNTextBox()
-        Me.lblAddress = New MNCommonLibrary.MNControlLabel()
+        Me.txtRemarks = New MNCommonLibrary.MNTextBox()
+        Me.lblRemarks = New MNCommonLibrary.MNControlLabel()
         Me.GroupBox3 = New MNCommonLibrary.MNGroupBox()
         Me.GroupBox2 = New MNCommonLibrary.MNGroupBox()
         Me.ActionTypeCheckedListBox = New ZendeRio.RSTTableActionTypeCheckListBox()
@@ -74,16 +74,16 @@ Partial Public Class RSTTableActionProccessForm
         CType(Me.dgActionTypeComboBox, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'pbxCourseSeLevel
+        'pbxSeLevel
         '
-        Me.pbxCourseSeLevel.Binding.ReadColumnName = "SeLevel"
-        Me.pbxCourseSeLevel.GridHosting.HostGrid = Me.MnDataGrid1
-        Me.pbxCourseSeLevel.ImageContainer = Me.imcSeLevels
-        Me.pbxCourseSeLevel.ImageIndexOffset = -1
-        Me.pbxCourseSeLevel.Location = New System.Drawing.Point(250, 200)
-        Me.pbxCourseSeLevel.Name = "pbxCourseSeLevel"
-        Me.pbxCourseSeLevel.Size = New System.Drawing.Size(96, 23)
-        Me.pbxCourseSeLevel.TabIndex = 45
+        Me.pbxSeLevel.Binding.ReadColumnName = "SeLevel"
+        Me.pbxSeLevel.GridHosting.HostGrid = Me.MnDataGrid1
+        Me.pbxSeLevel.ImageContainer = Me.imcSeLevels
+        Me.pbxSeLevel.ImageIndexOffset = -1
+        Me.pbxSeLevel.Location = New System.Drawing.Point(250, 200)
+        Me.pbxSeLevel.Name = "pbxSeLevel"
+        Me.pbxSeLevel.Size = New System.Drawing.Size(96, 23)
+        Me.pbxSeLevel.TabIndex = 45
         '
         'MnDataGrid1
         '
@@ -696,8 +696,8 @@ Partial Public Class RSTTableActionProccessForm
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.GroupBox1.Caption = New SharedLibrary.DualStrings("الشروط", "Condition")
         Me.GroupBox1.Controls.Add(Me.GroupBox4)
-        Me.GroupBox1.Controls.Add(Me.txtAddress)
-        Me.GroupBox1.Controls.Add(Me.lblAddress)
+        Me.GroupBox1.Controls.Add(Me.txtRemarks)
+        Me.GroupBox1.Controls.Add(Me.lblRemarks)
         Me.GroupBox1.Controls.Add(Me.GroupBox3)
         Me.GroupBox1.Controls.Add(Me.GroupBox2)
         Me.GroupBox1.Controls.Add(Me.clSeLevels)
@@ -732,26 +732,26 @@ Partial Public Class RSTTableActionProccessForm
         Me.GroupBox4.TabIndex = 55
         Me.GroupBox4.TabStop = False
         '
-        'txtAddress
+        'txtRemarks
         '
-        Me.txtAddress.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtRemarks.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.txtAddress.Location = New System.Drawing.Point(416, 136)
-        Me.txtAddress.Multiline = True
-        Me.txtAddress.Name = "txtAddress"
-        Me.txtAddress.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.txtAddress.Size = New System.Drawing.Size(184, 64)
-        Me.txtAddress.TabIndex = 54
+        Me.txtRemarks.Location = New System.Drawing.Point(416, 136)
+        Me.txtRemarks.Multiline = True
+        Me.txtRemarks.Name = "txtRemarks"
+        Me.txtRemarks.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtRemarks.Size = New System.Drawing.Size(184, 64)
+        Me.txtRemarks.TabIndex = 54
         '
-        'lblAddress
+        'lblRemarks
         '
-        Me.lblAddress.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.lblAddress.Caption = New SharedLibrary.DualStrings("ملاحظات:", "Remarks:")
-        Me.lblAddress.Control = Me.txtAddress
-        Me.lblAddress.Location = New System.Drawing.Point(600, 136)
-        Me.lblAddress.Name = "lblAddress"
-        Me.lblAddress.Size = New System.Drawing.Size(72, 16)
-        Me.lblAddress.TabIndex = 53
+        Me.lblRemarks.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.lblRemarks.Caption = New SharedLibrary.DualStrings("ملاحظات:", "Remarks:")
+        Me.lblRemarks.Control = Me.txtRemarks
+        Me.lblRemarks.Location = New System.Drawing.Point(600, 136)
+        Me.lblRemarks.Name = "lblRemarks"
+        Me.lblRemarks.Size = New System.Drawing.Size(72, 16)
+        Me.lblRemarks.TabIndex = 53
         '
         'GroupBox3
         '

@@ -25,7 +25,7 @@ Partial Public Class RSTTableActionProccessForm
             TableLookup.Value, ColorComboBox.Value, _
             FromActionDateDateBox.Value, ToActionDateDateBox.Value, FromActionTimeTimeBox.Value, ToActionTimeTimeBox.Value, _
             FromDurationTimeBox.Value, ToDurationTimeBox.Value, _
-            String.Join(",", clSeLevels.CheckedValues()), String.Join(",", ActionTypeCheckedListBox.CheckedValues()), txtAddress.Value)
+            String.Join(",", clSeLevels.CheckedValues()), String.Join(",", ActionTypeCheckedListBox.CheckedValues()), txtRemarks.Value)
         MnDataGrid1.GridBinder.RefreshData()
     End Sub
 

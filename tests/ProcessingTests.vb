@@ -48,7 +48,7 @@ Public Class ProcessingTests
                  Assert.Equal({lFirst}, View(lTable, Sub(f) f.clSeLevels.SetItemChecked(0, True)))
                  Assert.Equal({lFirst}, View(lTable, Sub(f) f.ActionTypeCheckedListBox.SetItemChecked(
                      f.ActionTypeCheckedListBox.Items.Cast(Of SharedLibrary.SLListBoxBase.ValueItem)().ToList().FindIndex(Function(i) lIDs(1).Equals(i.Value)), True)))
-                 Assert.Equal({lFirst}, View(lTable, Sub(f) f.txtAddress.Text = "شاي"))
+                 Assert.Equal({lFirst}, View(lTable, Sub(f) f.txtRemarks.Text = "شاي"))
                  ' Filters that match nothing show an empty grid.
                  Assert.Empty(View(lTable, Sub(f) f.FromEditDateDateBox.Text = DateTime.Today.AddDays(1).ToString("dd/MM/yyyy")))
              End Sub)
@@ -70,7 +70,7 @@ Public Class ProcessingTests
     Public Sub ColumnsPrintAndCloseWorkOnTheShownRows()
         Dim lIDs As Guid() = AddTwoActions("PR3")
         OnUi(Sub()
-                 Dim lForm As RSTTableActionProccessForm = OpenAndView(lIDs(0), Sub(f) f.txtAddress.Text = "قهوة")
+                 Dim lForm As RSTTableActionProccessForm = OpenAndView(lIDs(0), Sub(f) f.txtRemarks.Text = "قهوة")
                  Dim lShown As String() = lForm.MnDataGrid1.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Select(Function(c) c.Name.ToLower()).ToArray()
                  Assert.Equal({"tacode", "tarsttable_id_valuev", "taactiontype_id_valuev", "tamr", "taactiontime", "taduration", "taedittime", "selevel", "taremarks"}, lShown)
 

@@ -28,7 +28,7 @@ Public Class TableActionTests
                  TypeInto(lForm.RequestTimeTimeBox, "23:30")
                  TypeInto(lForm.StartTimeTimeBox, "00:10")
                  TypeInto(lForm.StartDateDateBox, "14/12/2026")
-                 lForm.txtAddress.Text = "عشاء"
+                 lForm.txtRemarks.Text = "عشاء"
                  lForm.DataBinder.SaveButton.PerformClick()
                  Dim lRow As DataRow = Query("SELECT * FROM rstTableAction WHERE rstTable_ID = @p1", lIDs(2)).Rows(0)
                  Assert.Equal(lType, lRow("rsttableactiontype_id"))
