@@ -203,10 +203,9 @@ Partial Public Class RSTRestaurantTreeForm
             Dim lNode As RestaurantTreeNode
 
 
-            ' Column 3 is ItemType in DataColumns order. A value of zero builds a
-            ' RestaurantTypeTreeNode and any other value builds a plain RestaurantTreeNode. Both
-            ' fill the same fields.
-            If pRow(3) = 0 Then
+            ' A restaurant row builds a RestaurantTypeTreeNode and any other row builds a plain
+            ' RestaurantTreeNode. Both fill the same fields.
+            If pRow(DataColumns.ItemType) = RSTCommon.ItemType.Restaurant Then
                 lNode = New RestaurantTypeTreeNode
 
             Else
@@ -232,19 +231,13 @@ Partial Public Class RSTRestaurantTreeForm
 
         Protected Overrides Function GetLoadResult(ByVal pID As System.Guid) As System.Data.DataSet
 
-            Dim lResult As SLSqlServer.StoredProcedureResult
-
-            lResult = SLSqlServer.RunStoredProcedureEx("sprRestaurantTreeLoad", False, pID, SLLocalization.IsEnglish)
-
-            Return lResult.DataSet
+            Return SLSqlServer.RunStoredProcedureEx("sprRestaurantTreeLoad", False, pID, SLLocalization.IsEnglish).DataSet
 
         End Function
 
         Protected Overrides Function GetContextInfo() As MNCommonLibrary.ContextInfo
 
-            Dim gContextInfo As ContextInfo = New ContextInfo("None avilable right now")
-
-            Return gContextInfo
+            Return New ContextInfo("None avilable right now")
 
         End Function
 
@@ -521,7 +514,6 @@ Partial Public Class RSTRestaurantTreeForm
 
     Protected Overrides Sub btnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim lForm As SLForm
-        Dim lSubGroupNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
 
 
         ' A new restaurant always opens blank. The selected node is not passed on.
@@ -534,10 +526,10 @@ Partial Public Class RSTRestaurantTreeForm
     Protected Sub mnuNewSection_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNewSection.Click
 
         Dim lForm As SLForm
-        Dim lSubGroupNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
+        Dim lSelectedNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
 
 
-        Dim lID As Guid = lSubGroupNode.ID
+        Dim lID As Guid = lSelectedNode.ID
 
         ' The selected node's ID is handed to the new section as its restaurant.
         lForm = New RSTSectionForm(RSTCommon.ActionType.CreateNew, lID, Guid.Empty)
@@ -550,16 +542,16 @@ Partial Public Class RSTRestaurantTreeForm
     Protected Sub mnuNewTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNewTable.Click
 
         Dim lForm As SLForm
-        Dim lSubGroupNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
+        Dim lSelectedNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
         ' The selected node is a section here, and its parent must be a RestaurantTreeNode,
         ' because its ID is passed as the restaurant ID.
-        Dim lBuildingNode As RestaurantTreeNode = CType(tvwMain.SelectedNode.Parent, RestaurantTreeNode)
+        Dim lParentNode As RestaurantTreeNode = CType(tvwMain.SelectedNode.Parent, RestaurantTreeNode)
 
-        Dim lSectionID As Guid = lSubGroupNode.ID
-        Dim lBuildingID As Guid = lBuildingNode.ID
+        Dim lSectionID As Guid = lSelectedNode.ID
+        Dim lRestaurantID As Guid = lParentNode.ID
 
 
-        lForm = New RSTTableForm(RSTCommon.ActionType.CreateNew, lBuildingID, lSectionID, Guid.Empty)
+        lForm = New RSTTableForm(RSTCommon.ActionType.CreateNew, lRestaurantID, lSectionID, Guid.Empty)
         lForm.MdiParent = SLApplication.MainForm
         lForm.Show()
 
@@ -569,13 +561,11 @@ Partial Public Class RSTRestaurantTreeForm
     Protected Sub mnuActionTable_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuActionTable.Click
 
         Dim lForm As SLForm
-        Dim lSubGroupNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
-        Dim lBuildingNode As RestaurantTreeNode = CType(tvwMain.SelectedNode.Parent, RestaurantTreeNode)
+        Dim lSelectedNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
 
-        Dim lTableID As Guid = lSubGroupNode.ID
-        Dim lBuildingID As Guid = lBuildingNode.ID
+        Dim lTableID As Guid = lSelectedNode.ID
 
-        ' Only the selected table's ID is passed. The parent is read but not handed to the form.
+        ' Only the selected table's ID is passed.
         lForm = New RSTTableActionForm(RSTCommon.ActionType.CreateNew, Guid.Empty, lTableID)
         lForm.MdiParent = SLApplication.MainForm
         lForm.Show()
@@ -588,32 +578,32 @@ Partial Public Class RSTRestaurantTreeForm
 
         Dim lForm As SLForm
 
-        Dim lSubGroupNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
+        Dim lSelectedNode As RestaurantTreeNode = CType(tvwMain.SelectedNode, RestaurantTreeNode)
         ' For a restaurant the parent is the root, which is also a RestaurantTreeNode, so this
         ' cast holds at every item level.
-        Dim lBuildingNode As RestaurantTreeNode = CType(tvwMain.SelectedNode.Parent, RestaurantTreeNode)
+        Dim lParentNode As RestaurantTreeNode = CType(tvwMain.SelectedNode.Parent, RestaurantTreeNode)
 
-        Dim lID As Guid = lSubGroupNode.ID
+        Dim lID As Guid = lSelectedNode.ID
 
 
         ' An item with an empty ID opens no card.
-        If lID.ToString = Guid.Empty.ToString Then
+        If lID = Guid.Empty Then
 
             Exit Sub
 
         End If
-        If lSubGroupNode.ItemType = RSTCommon.ItemType.Restaurant Then
+        If lSelectedNode.ItemType = RSTCommon.ItemType.Restaurant Then
 
             lForm = New RSTRestaurantForm(RSTCommon.ActionType.NavigateTo, lID)
 
-        ElseIf lSubGroupNode.ItemType = RSTCommon.ItemType.Section Then
+        ElseIf lSelectedNode.ItemType = RSTCommon.ItemType.Section Then
 
             lForm = New RSTSectionForm(RSTCommon.ActionType.NavigateTo, Guid.Empty, lID)
 
-        ElseIf lSubGroupNode.ItemType = RSTCommon.ItemType.Table Then
+        ElseIf lSelectedNode.ItemType = RSTCommon.ItemType.Table Then
 
             ' The table card receives the parent section's ID in the third argument.
-            lForm = New RSTTableForm(RSTCommon.ActionType.NavigateTo, Guid.Empty, lBuildingNode.ID, lID)
+            lForm = New RSTTableForm(RSTCommon.ActionType.NavigateTo, Guid.Empty, lParentNode.ID, lID)
 
         Else
             ' An item type without a card form opens nothing, so lForm is never shown unassigned.
