@@ -249,7 +249,7 @@ Partial Public Class RSTTableActionForm
 #Region " Private Windows Event Handlers "
 
   Private Function OpenCustomTableActionPrintForm(ByVal pTableAction_ID As Guid) As LabelPrinter.LPMainForm
-    Dim cmdText As String = "sprrstTableActionForLabelDesigner '" & CType(DataBinder.CurrentRowID, Guid).ToString & "' "
+    Dim cmdText As String = "sprrstTableActionForLabelDesigner '" & pTableAction_ID.ToString & "' "
     Return New LabelPrinter.LPMainForm(cmdText, New LPCommon.TableColumnInfo, -1, LabelType.rstTableActionSingle, Nothing, New DualStrings("طباعة عمليات الطاولة", "Print Table Action"))
   End Function
 
@@ -292,7 +292,7 @@ Partial Public Class RSTTableActionForm
     If SLData.IsVoid(EndDateDateBox.Text) Then EndTimeTimeBox.Value = ""
   End Sub
 
-  Private Sub ClientAccLookupBox1_ValueUpdated(ByVal sender As Object) Handles AgentAccLookupBox.ValueUpdated
+  Private Sub AgentAccLookupBox_ValueUpdated(ByVal sender As Object) Handles AgentAccLookupBox.ValueUpdated
     GetMrName(AgentAccLookupBox.Value)
   End Sub
 
@@ -462,11 +462,11 @@ Partial Public Class RSTTableActionForm
 
     nSpane = pDate1.Subtract(pDate2)
     If nSpane.Days > 0 Then
-      Return (nSpane.Days).ToString("00") & " | " & (nSpane.Hours).ToString("00") & ":" & (nSpane.Minutes).ToString("00") & ":" & (nSpane.Seconds).ToString("00")
+      Return nSpane.Days.ToString("00") & " | " & nSpane.Hours.ToString("00") & ":" & nSpane.Minutes.ToString("00") & ":" & nSpane.Seconds.ToString("00")
     ElseIf nSpane.Hours > 0 Then
-      Return (nSpane.Hours).ToString("00") & ":" & (nSpane.Minutes).ToString("00") & ":" & (nSpane.Seconds).ToString("00")
+      Return nSpane.Hours.ToString("00") & ":" & nSpane.Minutes.ToString("00") & ":" & nSpane.Seconds.ToString("00")
     Else
-      Return (nSpane.Minutes).ToString("00") & ":" & (nSpane.Seconds).ToString("00")
+      Return nSpane.Minutes.ToString("00") & ":" & nSpane.Seconds.ToString("00")
     End If
   End Function
 
